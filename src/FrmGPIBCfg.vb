@@ -82,6 +82,8 @@ Public Class FrmGPIBCfg
         End If
         ' Hide rather than Close, so the caller can still read sResourceString and sComSetting
         ' afterwards.
+        ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
@@ -89,6 +91,7 @@ Public Class FrmGPIBCfg
     ''' Cancel also only hides and leaves sResourceString as it was.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 

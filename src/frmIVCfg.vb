@@ -100,6 +100,8 @@ Public Class frmIVCfg
 
         ' Hiding keeps this instance and its fields for the next Show. The form has no control
         ' box, so OK is the button that leaves it.
+        ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
         oParent.Activate()
 

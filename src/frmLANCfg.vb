@@ -198,6 +198,8 @@ Public Class frmLANCfg
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Hiding keeps this instance and its connection. Load runs only on the first Show, so a
         ' later Show does not re-read the instrument unless Refresh is pressed.
+        ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
         ' oParent is typed Object, so Activate, bConnected and bOutputMode are resolved at run
         ' time.

@@ -61,6 +61,8 @@ Public Class frmOutputDelayCfg
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The form is hidden, not closed, so the same instance and its values can be shown again.
+        ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
         oParent.Activate()
     End Sub

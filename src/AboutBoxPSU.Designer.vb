@@ -1,0 +1,84 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class AboutBoxPSU
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lblProduct = New System.Windows.Forms.Label()
+        Me.lblVersion = New System.Windows.Forms.Label()
+        Me.lblFirmware = New System.Windows.Forms.Label()
+        Me.btnOK = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'lblProduct
+        '
+        Me.lblProduct.Location = New System.Drawing.Point(12, 15)
+        Me.lblProduct.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.lblProduct.Name = "lblProduct"
+        Me.lblProduct.Size = New System.Drawing.Size(300, 22)
+        Me.lblProduct.TabIndex = 0
+        Me.lblProduct.Text = "PSU Application"
+        '
+        'lblVersion
+        '
+        Me.lblVersion.Location = New System.Drawing.Point(12, 45)
+        Me.lblVersion.Name = "lblVersion"
+        Me.lblVersion.Size = New System.Drawing.Size(300, 22)
+        Me.lblVersion.TabIndex = 1
+        '
+        'lblFirmware
+        '
+        Me.lblFirmware.Location = New System.Drawing.Point(12, 72)
+        Me.lblFirmware.Name = "lblFirmware"
+        Me.lblFirmware.Size = New System.Drawing.Size(300, 22)
+        Me.lblFirmware.TabIndex = 2
+        '
+        'btnOK
+        '
+        Me.btnOK.Location = New System.Drawing.Point(212, 105)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(100, 32)
+        Me.btnOK.TabIndex = 3
+        Me.btnOK.Text = "OK"
+        Me.btnOK.UseVisualStyleBackColor = True
+        '
+        'AboutBoxPSU
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(324, 149)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Controls.Add(Me.lblProduct)
+        Me.Controls.Add(Me.lblVersion)
+        Me.Controls.Add(Me.lblFirmware)
+        Me.Controls.Add(Me.btnOK)
+        Me.Name = "AboutBoxPSU"
+        Me.Text = "About"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lblProduct As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblFirmware As System.Windows.Forms.Label
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+End Class
