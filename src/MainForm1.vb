@@ -408,6 +408,9 @@ Public Class MainForm1
         If bOutputMode Then
             If MsgBoxResult.Yes = MsgBox("PSU Output mode will Turn OFF!", MsgBoxStyle.YesNo) Then
                 swOutput.Value = False
+                ' The timer is paused, so the OUTP command that swOutput queued is never polled out
+                ' (the menu command replaces it): send it here.
+                oConn.sendCmd(cmdSetOutp + "0")
                 oPwrConfig.ShowDialog()
             End If
         Else

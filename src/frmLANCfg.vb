@@ -478,7 +478,7 @@ Public Class frmLANCfg
     ''' <param name="sOld"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub doSetting(ByVal sCmd As String, ByRef txtBox As Object, ByVal sOld As String, ByVal e As Windows.Forms.KeyEventArgs)
+    Private Sub doSetting(ByVal sCmd As String, ByRef txtBox As Object, ByRef sOld As String, ByVal e As Windows.Forms.KeyEventArgs)
         ' txtBox is typed Object, so Text, Trim and BackColor are late-bound. The call works with
         ' both TextBox and MaskedTextBox.
         Dim bRtn As Boolean
@@ -493,13 +493,13 @@ Public Class frmLANCfg
                             ' Addresses go out trimmed and wrapped in double quotes. If the check
                             ' fails, nothing is sent, but the box still turns white below.
                             oConn.sendCmd(sCmd + """" + txtBox.Text.trim + """") 'Use Trim function to remove the leading & trailing white space, tabs, carriage returns, etc.
-                            sHostName = txtBox.Text
+                            sOld = txtBox.Text
                         End If
                     Else 'valid for non-IP address
                         ' Text without a dot is sent as typed, with no quotes and no trimming,
                         ' straight after the command.
                         oConn.sendCmd(sCmd + txtBox.Text)
-                        sHostName = txtBox.Text
+                        sOld = txtBox.Text
                     End If
                 Else
                     ' While the output mode flag is set, Enter sends nothing and puts back the

@@ -97,11 +97,11 @@ Public Class MainWindowTests
                    Sent(oMain)
                    oMain.swOutput.Value = True
                    Sent(oMain)
-                   Assert.Equal("+5.00", oSim.Handle("VOLT?"))
-                   Assert.Equal("+2.000", oSim.Handle("CURR?"))
-                   Assert.Equal("+4.000", oSim.Handle("CURR:PROT?"))
-                   Assert.Equal("+0.500", oSim.Handle("RES?"))
-                   Assert.Equal("1", oSim.Handle("OUTP?"))
+                   AssertPsu(oSim, "VOLT?", "+5.00")
+                   AssertPsu(oSim, "CURR?", "+2.000")
+                   AssertPsu(oSim, "CURR:PROT?", "+4.000")
+                   AssertPsu(oSim, "RES?", "+0.500")
+                   AssertPsu(oSim, "OUTP?", "1")
                    ' 5 V through 0.5 ohm into the 10 ohm load: constant voltage.
                    Assert.True(WaitFor(Function() oMain.txtDispCurr.Text = "+0.476" And oMain.Led2.Value), oMain.txtDispCurr.Text)
                    Assert.Equal("+4.76", oMain.txtDispVolt.Text)
@@ -123,15 +123,15 @@ Public Class MainWindowTests
                    Connect(oMain)
                    oMain.swBleeder.Value = False
                    Sent(oMain)
-                   Assert.Equal("0", oSim.Handle("CONF:BLE:STAT?"))
+                   AssertPsu(oSim, "CONF:BLE:STAT?", "0")
                    oMain.swBuzzer.Value = False
                    Sent(oMain)
-                   Assert.Equal("0", oSim.Handle("CONF:BEEP:STAT?"))
+                   AssertPsu(oSim, "CONF:BEEP:STAT?", "0")
                    oSim.Handle("OUTP 1")
                    Assert.True(WaitFor(Function() oMain.swOutput.Value And oMain.bOutputMode))
                    oMain.swOutput.Value = False
                    Sent(oMain)
-                   Assert.Equal("0", oSim.Handle("OUTP?"))
+                   AssertPsu(oSim, "OUTP?", "0")
                    Close(oMain)
                End Sub)
         oSim.Stop()
@@ -154,7 +154,7 @@ Public Class MainWindowTests
                    oMain.rangeOVP.Value = 5
                    Assert.True(WaitFor(Function() sType <> ""))
                    Assert.Equal("OVP ERROR!", sType)
-                   Assert.Equal("0", oSim.Handle("STAT:QUES:COND?"))
+                   AssertPsu(oSim, "STAT:QUES:COND?", "0")
                    Assert.True(WaitFor(Function() Not oMain.swOutput.Value))
                    Close(oMain)
                End Sub)

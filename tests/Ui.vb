@@ -53,12 +53,12 @@ Public Module Ui
     ''' Runs oAction on the first visible window of type T that opens, e.g. a modal dialog
     ''' that the next click shows.
     ''' </summary>
-    Public Sub OnDialog(Of T As Form)(ByVal oAction As Action(Of T))
+    Public Sub OnDialog(Of T As Form)(ByVal oAction As Action(Of T), Optional ByVal sTypeName As String = Nothing)
         Dim oTimer As New System.Windows.Forms.Timer
         oTimer.Interval = 50
         AddHandler oTimer.Tick, Sub()
                                     For Each oForm As Form In Application.OpenForms
-                                        If TypeOf oForm Is T And oForm.Visible Then
+                                        If TypeOf oForm Is T And oForm.Visible And (sTypeName Is Nothing OrElse oForm.GetType().Name = sTypeName) Then
                                             oTimer.Dispose()
                                             oAction(CType(oForm, T))
                                             Exit For
@@ -83,6 +83,20 @@ Public Module Ui
         GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A key pressed in a control, as the keyboard would raise it.</summary>
+    Public Sub Key(ByVal oControl As Control, ByVal eKey As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, {New KeyEventArgs(eKey)})
+    End Sub
+
+    ''' <summary>Answers the next message box with the button of that text.</summary>
+    Public Sub OnMessageBox(ByVal sButton As String)
+        OnDialog(Of Form)(Sub(oBox)
+                              For Each oButton As Control In oBox.Controls
+                                  If TypeOf oButton Is Button And oButton.Text.Replace("&", "") = sButton Then CType(oButton, Button).PerformClick()
+                              Next
+                          End Sub, "MessageBoxForm")
+    End Sub
+
     ''' <summary>The program's start: MainForm1 shown, disconnected.</summary>
     Public Function StartMain() As MainForm1
         Dim oMain As New MainForm1
@@ -103,6 +117,14 @@ Public Module Ui
     ''' <summary>Waits until the polling has sent what the main window queued.</summary>
     Public Sub Sent(ByVal oMain As MainForm1)
         Assert.True(WaitFor(Function() oMain.txtSendBuffer.Text = ""))
+    End Sub
+
+    ''' <summary>
+    ''' The PSU's answer to a query, once the commands sent before it have arrived over TCP.
+    ''' </summary>
+    Public Sub AssertPsu(ByVal oSim As Simulator, ByVal sQuery As String, ByVal sExpected As String)
+        WaitFor(Function() oSim.Handle(sQuery) = sExpected, 2000)
+        Assert.Equal(sExpected, oSim.Handle(sQuery))
     End Sub
 
     ''' <summary>Closes the main window as a user would; it closes the session.</summary>

@@ -1,0 +1,150 @@
+Imports PsuSim
+
+''' <summary>The configuration dialogs, opened from the main window against the simulated PSU.</summary>
+Public Class DialogTests
+    <Fact>
+    Public Sub OutputDelayConfigReadsAndSendsTheDelays()
+        Dim oSim As Simulator = StartPsu()
+        oSim.Handle("OUTP:DEL:ON 1.5")
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Connect(oMain)
+                   Dim dShown As Double
+                   OnDialog(Of frmOutputDelayCfg)(Sub(oDlg)
+                                                      dShown = oDlg.rangeOnDelay.Value
+                                                      oDlg.rangeOffDelay.Value = 2.25
+                                                      oDlg.btnOK.PerformClick()
+                                                  End Sub)
+                   oMain.btnOuputDelayCfg.PerformClick()
+                   Assert.Equal(1.5, dShown)
+                   AssertPsu(oSim, "OUTP:DEL:OFF?", "+2.25")
+                   ' Back from the dialog the main window polls again: a delay lights DLY.
+                   Assert.True(oMain.Enabled)
+                   Assert.True(WaitFor(Function() oMain.Led3.Value))
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub IVConfigReadsAndSendsModeAndSlewRates()
+        Dim oSim As Simulator = StartPsu()
+        oSim.Handle("OUTP:MODE CCHS")
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Connect(oMain)
+                   Dim bCCHS As Boolean
+                   OnDialog(Of frmIVCfg)(Sub(oDlg)
+                                             bCCHS = oDlg.optCCHS.Checked
+                                             oDlg.optCVLS.Checked = True
+                                             oDlg.rangeVolSlewUp.Value = 1.234
+                                             oDlg.btnOK.PerformClick()
+                                         End Sub)
+                   oMain.btnIVCfg.PerformClick()
+                   Assert.True(bCCHS)
+                   AssertPsu(oSim, "OUTP:MODE?", "2")
+                   AssertPsu(oSim, "VOLT:SLEW:RIS?", "+1.234")
+                   ' Mode 2 lights VSR.
+                   Assert.True(WaitFor(Function() oMain.Led1.Value))
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub LanConfigSendsWithEnterAndEscapeBringsBackEachBoxsOwnValue()
+        Dim oSim As Simulator = StartPsu()
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Connect(oMain)
+                   Dim sRead, sIPAfterEscape, sHostAfterEscape As String
+                   OnDialog(Of frmLANCfg)(Sub(oDlg)
+                                              sRead = oDlg.txtIPAddr.Text
+                                              oDlg.txtIPAddr.Text = "10.0.0.7"
+                                              Key(oDlg.txtIPAddr, Keys.Enter)
+                                              oDlg.txtIPAddr.Text = "10.0.0.99"
+                                              Key(oDlg.txtIPAddr, Keys.Escape)
+                                              sIPAfterEscape = oDlg.txtIPAddr.Text
+                                              oDlg.txtHostName.Text = "other"
+                                              Key(oDlg.txtHostName, Keys.Escape)
+                                              sHostAfterEscape = oDlg.txtHostName.Text
+                                              oDlg.rdoDHCPEnable.Checked = True
+                                              oDlg.Button1.PerformClick()
+                                          End Sub)
+                   oMain.btnLANCfg.PerformClick()
+                   Assert.Equal("127.0.0.1", sRead)
+                   AssertPsu(oSim, "SYST:COMM:LAN:IPAD?", "10.0.0.7")
+                   Assert.Equal("10.0.0.7", sIPAfterEscape)
+                   Assert.Equal("psu-sim", sHostAfterEscape)
+                   AssertPsu(oSim, "SYST:COMM:LAN:DHCP?", "1")
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub PowerOnConfigTurnsTheOutputOffAndSetsTheControlSource()
+        Dim oSim As Simulator = StartPsu()
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Connect(oMain)
+                   oSim.Handle("OUTP 1")
+                   Assert.True(WaitFor(Function() oMain.bOutputMode))
+                   Dim bLocal As Boolean
+                   OnMessageBox("Yes")
+                   OnDialog(Of frmPowerCfg)(Sub(oDlg)
+                                                bLocal = oDlg.optVolt0.Checked And oDlg.optCurr0.Checked
+                                                oDlg.optVolt1.Checked = True
+                                                oDlg.btnOK.PerformClick()
+                                            End Sub)
+                   oMain.btnPwrOnCfg.PerformClick()
+                   Assert.True(bLocal)
+                   AssertPsu(oSim, "CONF:VOLT:CTRL?", "1")
+                   AssertPsu(oSim, "OUTP?", "0")
+                   ' Reconnected, the main window shows the source and locks the editors.
+                   oMain.btnConnCfg.PerformClick()
+                   oMain.oConn.btnDisconnect.PerformClick()
+                   oMain.oConn.btnOK.PerformClick()
+                   Activated(oMain)
+                   Connect(oMain)
+                   Assert.Equal("Voltage(Ext-V)", oMain.rangeMinimumLabel.Text)
+                   Assert.False(oMain.rangeVoltage.Enabled)
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub SystemInformationAndAboutShowThePsuAndTheProgram()
+        Dim oSim As Simulator = StartPsu()
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Dim sFirmwareBefore As String = ""
+                   OnDialog(Of AboutBoxPSU)(Sub(oAbout)
+                                                sFirmwareBefore = oAbout.lblFirmware.Text
+                                                oAbout.btnOK.PerformClick()
+                                            End Sub)
+                   oMain.btnAbout.PerformClick()
+                   Assert.Equal("Firmware ", sFirmwareBefore)
+                   Connect(oMain)
+                   Dim aInfo() As String = Nothing
+                   OnDialog(Of frmSysInfo)(Sub(oDlg)
+                                               aInfo = {oDlg.lblMaker.Text, oDlg.lblModel.Text, oDlg.lblSerial.Text, oDlg.lblFirmware.Text, oDlg.lblAppVer.Text}
+                                               oDlg.btnOK.PerformClick()
+                                           End Sub)
+                   oMain.btnSysInfo.PerformClick()
+                   Assert.Equal({"SIMULATED", "PSU30-5", "SN000001", "1.00", "1.2.5.8"}, aInfo)
+                   Dim sVersion As String = "", sFirmware As String = ""
+                   OnDialog(Of AboutBoxPSU)(Sub(oAbout)
+                                                sVersion = oAbout.lblVersion.Text
+                                                sFirmware = oAbout.lblFirmware.Text
+                                                oAbout.btnOK.PerformClick()
+                                            End Sub)
+                   oMain.btnAbout.PerformClick()
+                   Assert.Equal("Version 1.2.5.8", sVersion)
+                   Assert.Equal("Firmware 1.00", sFirmware)
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+End Class
