@@ -44,6 +44,8 @@ Public Class DialogTests
                    Assert.True(bCCHS)
                    AssertPsu(oSim, "OUTP:MODE?", "2")
                    AssertPsu(oSim, "VOLT:SLEW:RIS?", "+1.234")
+                   ' Reading the PSU's limits into the editors sends none of their edges back.
+                   AssertPsu(oSim, "CURR:SLEW:FALL?", "+9.999")
                    ' Mode 2 lights VSR.
                    Assert.True(WaitFor(Function() oMain.Led1.Value))
                    Close(oMain)

@@ -162,6 +162,36 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub OcpAlarmComesBackUntilTheTripIsCleared()
+        Dim oSim As Simulator = StartPsu()
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   Connect(oMain)
+                   Dim aShown As New List(Of String)
+                   ' First Exit alone: the trip stays latched and the alarm shows again.
+                   OnDialog(Of frmError)(Sub(oErr)
+                                             aShown.Add(oErr.lblErrType.Text)
+                                             oErr.btnExit.PerformClick()
+                                             OnDialog(Of frmError)(Sub(oAgain)
+                                                                       aShown.Add(oAgain.lblErrType.Text)
+                                                                       oAgain.btnProtectClean.PerformClick()
+                                                                       oAgain.btnExit.PerformClick()
+                                                                   End Sub)
+                                         End Sub)
+                   oSim.Handle("VOLT 10")
+                   oSim.Handle("OUTP 1")
+                   oMain.rangeOCP.Value = 0.5
+                   Assert.True(WaitFor(Function() aShown.Count = 2))
+                   Assert.Equal({"OCP ERROR!", "OCP ERROR!"}, aShown)
+                   AssertPsu(oSim, "STAT:QUES:COND?", "0")
+                   Pump(1000)
+                   Assert.Equal(2, aShown.Count)
+                   Close(oMain)
+               End Sub)
+        oSim.Stop()
+    End Sub
+
+    <Fact>
     Public Sub ClosingTheMainWindowClosesTheSession()
         Dim oSim As Simulator = StartPsu()
         Ui.Run(Sub()

@@ -1,39 +1,17 @@
 ' Stand-in for the parts of NI Measurement Studio (NationalInstruments.UI and
 ' NationalInstruments.UI.WindowsForms) that the program uses: NumericEdit, Led and Switch.
-
 Imports System.ComponentModel
 Imports System.Globalization
 
 Namespace NationalInstruments.UI
 
-    ''' <summary>A closed interval. A minimum above the maximum is swapped rather than refused.</summary>
     Public Class Range
-        Private ReadOnly _min As Double, _max As Double
+        Public ReadOnly Minimum, Maximum As Double
 
-        Public Sub New(minimum As Double, maximum As Double)
-            _min = Math.Min(minimum, maximum)
-            _max = Math.Max(minimum, maximum)
+        Public Sub New(ByVal min As Double, ByVal max As Double)
+            Minimum = min
+            Maximum = max
         End Sub
-
-        Public ReadOnly Property Minimum As Double
-            Get
-                Return _min
-            End Get
-        End Property
-
-        Public ReadOnly Property Maximum As Double
-            Get
-                Return _max
-            End Get
-        End Property
-
-        Public Function Contains(value As Double) As Boolean
-            Return value >= _min AndAlso value <= _max
-        End Function
-
-        Public Overrides Function ToString() As String
-            Return String.Format(CultureInfo.CurrentCulture, "{0}, {1}", _min, _max)
-        End Function
     End Class
 
     Public Enum NumericCoercionMode
@@ -42,14 +20,10 @@ Namespace NationalInstruments.UI
     End Enum
 
     Public Enum NumericOutOfRangeMode
-        ThrowException
         CoerceToRange
     End Enum
 
     Public Enum LedStyle
-        Round
-        Round3D
-        Square
         Square3D
     End Enum
 
@@ -58,27 +32,16 @@ Namespace NationalInstruments.UI
         VerticalSlide
     End Enum
 
-    ''' <summary>Fixed-point display with a set number of decimals and no thousands separators.</summary>
+    ''' <summary>Fixed decimals, no thousands separators.</summary>
     Public Class NumericFormatMode
-        Private ReadOnly _decimals As Integer
+        Private iDecimals As Integer
 
-        Private Sub New(decimalDigits As Integer)
-            If decimalDigits < 0 Then Throw New ArgumentOutOfRangeException(NameOf(decimalDigits))
-            _decimals = decimalDigits
-        End Sub
-
-        Public Shared Function CreateSimpleDoubleMode(decimalDigits As Integer) As NumericFormatMode
-            Return New NumericFormatMode(decimalDigits)
+        Public Shared Function CreateSimpleDoubleMode(ByVal decimals As Integer) As NumericFormatMode
+            Return New NumericFormatMode With {.iDecimals = decimals}
         End Function
 
-        Public ReadOnly Property DecimalDigits As Integer
-            Get
-                Return _decimals
-            End Get
-        End Property
-
-        Public Function FormatDouble(value As Double) As String
-            Return value.ToString("F" & _decimals.ToString(CultureInfo.InvariantCulture), CultureInfo.CurrentCulture)
+        Friend Function Format(ByVal value As Double) As String
+            Return value.ToString("F" & iDecimals, CultureInfo.CurrentCulture)
         End Function
     End Class
 
@@ -88,24 +51,6 @@ Namespace NationalInstruments.UI
 
     Public Class AfterChangeNumericValueEventArgs
         Inherits EventArgs
-        Private ReadOnly _old As Double, _new As Double
-
-        Public Sub New(oldValue As Double, newValue As Double)
-            _old = oldValue
-            _new = newValue
-        End Sub
-
-        Public ReadOnly Property OldValue As Double
-            Get
-                Return _old
-            End Get
-        End Property
-
-        Public ReadOnly Property NewValue As Double
-            Get
-                Return _new
-            End Get
-        End Property
     End Class
 
 End Namespace
@@ -113,155 +58,116 @@ End Namespace
 Namespace NationalInstruments.UI.WindowsForms
 
     ''' <summary>
-    ''' A number box with up/down buttons. Value is coerced to CoercionInterval (ToInterval) and then
-    ''' into Range; AfterChangeValue is raised only when the coerced value differs from the old one,
-    ''' and never between BeginInit and EndInit. Typed text is taken on Enter or on leaving the box;
-    ''' text that is not a number reverts to the current value.
+    ''' A number box with up/down buttons. Value is coerced to the nearest step of
+    ''' CoercionInterval (ToInterval) and into Range; AfterChangeValue is raised when the coerced
+    ''' value differs from the old one, except between BeginInit and EndInit (the designer's own
+    ''' settings). Typed text is taken on Enter or on leaving the box; text that is not a number
+    ''' reverts.
     ''' </summary>
-    <DefaultEvent("AfterChangeValue")>
     Public Class NumericEdit
         Inherits UpDownBase
         Implements ISupportInitialize
 
-        Private _value As Double
-        Private _range As New Range(Double.MinValue, Double.MaxValue)
-        Private _coercionMode As NumericCoercionMode = NumericCoercionMode.None
-        Private _interval As Double = 1
-        Private _format As NumericFormatMode = NumericFormatMode.CreateSimpleDoubleMode(2)
-        Private _outOfRangeMode As NumericOutOfRangeMode = NumericOutOfRangeMode.CoerceToRange
-        Private _initializing As Boolean
+        Private dValue As Double
+        Private oRange As New Range(Double.MinValue, Double.MaxValue)
+        Private dInterval As Double = 1
+        Private oFormat As NumericFormatMode = NumericFormatMode.CreateSimpleDoubleMode(2)
+        Private bInitializing As Boolean
+        Public CoercionMode As NumericCoercionMode = NumericCoercionMode.None
+        Public OutOfRangeMode As NumericOutOfRangeMode = NumericOutOfRangeMode.CoerceToRange
 
-        Public Event AfterChangeValue As EventHandler(Of AfterChangeNumericValueEventArgs)
-        Public Event UpButtonClicked As EventHandler
-        Public Event DownButtonClicked As EventHandler
+        Public Event AfterChangeValue(ByVal sender As Object, ByVal e As AfterChangeNumericValueEventArgs)
+        Public Event UpButtonClicked(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event DownButtonClicked(ByVal sender As Object, ByVal e As EventArgs)
 
         Public Sub New()
-            ' Mono docks the Fill text box before the spinner, so the spinner covers the end of the
-            ' text; bringing the box to the front makes it dock last, beside the spinner.
-            For Each c As Control In Controls
-                If TypeOf c Is TextBox Then c.BringToFront()
+            ' Mono docks the text box before the spinner, which then covers the end of the text;
+            ' in front, the box docks last, beside the spinner.
+            For Each oChild As Control In Controls
+                If TypeOf oChild Is TextBox Then oChild.BringToFront()
             Next
             UpdateEditText()
         End Sub
 
         Public Property Value As Double
             Get
-                Return _value
+                Return dValue
             End Get
-            Set(value As Double)
-                If _outOfRangeMode = NumericOutOfRangeMode.ThrowException AndAlso Not _range.Contains(value) Then
-                    Throw New ArgumentOutOfRangeException(NameOf(value))
-                End If
-                ' Code that re-asserts the current value (the main form polls the device) must not
-                ' wipe out what the user is typing.
-                If UserEdit AndAlso Not Double.IsNaN(value) AndAlso Coerce(value) = _value Then Return
+            Set(ByVal value As Double)
+                ' A poll that sets the value the box already has leaves what the user is typing.
+                If UserEdit And Coerce(value) = dValue Then Return
                 SetValue(value)
             End Set
         End Property
 
+        ''' <summary>
+        ''' A new range coerces the current value into it without AfterChangeValue: the dialogs
+        ''' assign the PSU's range before they read its value, and must not send the edge back.
+        ''' </summary>
         Public Property Range As Range
             Get
-                Return _range
+                Return oRange
             End Get
-            Set(value As Range)
-                If value Is Nothing Then Throw New ArgumentNullException(NameOf(value))
-                _range = value
-                SetValue(_value)
-            End Set
-        End Property
-
-        Public Property CoercionMode As NumericCoercionMode
-            Get
-                Return _coercionMode
-            End Get
-            Set(value As NumericCoercionMode)
-                _coercionMode = value
+            Set(ByVal value As Range)
+                oRange = value
+                dValue = Coerce(dValue)
                 UpdateEditText()
             End Set
         End Property
 
         Public Property CoercionInterval As Double
             Get
-                Return _interval
+                Return dInterval
             End Get
-            Set(value As Double)
-                If Not (value > 0) OrElse Double.IsInfinity(value) Then Throw New ArgumentOutOfRangeException(NameOf(value))
-                _interval = value
+            Set(ByVal value As Double)
+                dInterval = value
                 UpdateEditText()
             End Set
         End Property
 
         Public Property FormatMode As NumericFormatMode
             Get
-                Return _format
+                Return oFormat
             End Get
-            Set(value As NumericFormatMode)
-                If value Is Nothing Then Throw New ArgumentNullException(NameOf(value))
-                _format = value
+            Set(ByVal value As NumericFormatMode)
+                oFormat = value
                 UpdateEditText()
             End Set
         End Property
 
-        Public Property OutOfRangeMode As NumericOutOfRangeMode
-            Get
-                Return _outOfRangeMode
-            End Get
-            Set(value As NumericOutOfRangeMode)
-                _outOfRangeMode = value
-            End Set
-        End Property
-
-        Private ReadOnly Property StepSize As Double
-            Get
-                Return If(_coercionMode = NumericCoercionMode.ToInterval, _interval, 1.0)
-            End Get
-        End Property
-
-        Private Function Coerce(v As Double) As Double
-            If _coercionMode = NumericCoercionMode.ToInterval Then v = ToInterval(v, _interval)
-            Return Math.Min(Math.Max(v, _range.Minimum), _range.Maximum)
-        End Function
-
-        ' Decimal arithmetic keeps 99.4 at 0.001 steps as 99.4 rather than 99.40000000000001.
-        Private Shared Function ToInterval(v As Double, interval As Double) As Double
-            Try
-                Dim d = CDec(interval)
-                If d <> 0D Then Return CDbl(Math.Round(CDec(v) / d, MidpointRounding.AwayFromZero) * d)
-            Catch ex As OverflowException
-            End Try
-            Return Math.Round(v / interval, MidpointRounding.AwayFromZero) * interval
-        End Function
-
-        Private Sub SetValue(v As Double)
-            If Double.IsNaN(v) Then
-                UpdateEditText()
-                Return
+        ' Decimal arithmetic keeps 99.4 at steps of 0.001 as 99.4, not 99.40000000000001.
+        Private Function Coerce(ByVal dNew As Double) As Double
+            If CoercionMode = NumericCoercionMode.ToInterval Then
+                dNew = CDbl(Math.Round(CDec(dNew) / CDec(dInterval), MidpointRounding.AwayFromZero) * CDec(dInterval))
             End If
-            Dim old = _value
-            _value = Coerce(v)
+            Return Math.Min(Math.Max(dNew, oRange.Minimum), oRange.Maximum)
+        End Function
+
+        Private Sub SetValue(ByVal dNew As Double)
+            Dim dOld As Double = dValue
+            dValue = Coerce(dNew)
             UpdateEditText()
-            If _value <> old AndAlso Not _initializing Then
-                RaiseEvent AfterChangeValue(Me, New AfterChangeNumericValueEventArgs(old, _value))
+            If dValue <> dOld And Not bInitializing Then
+                RaiseEvent AfterChangeValue(Me, New AfterChangeNumericValueEventArgs)
             End If
         End Sub
 
         Protected Overrides Sub UpdateEditText()
-            ' UserEdit is cleared first: Mono's UpDownBase.Text setter re-validates while it is set.
+            ' Cleared first: Mono's UpDownBase validates again while Text is set.
             UserEdit = False
-            Dim shown = _format.FormatDouble(_value)
-            If Text = shown Then Return ' keeps the caret and selection when a poll re-sets the same value
+            Dim sShown As String = oFormat.Format(dValue)
+            ' Leaves the caret where it is when a poll sets the same value.
+            If Text = sShown Then Return
             ChangingText = True
-            Text = shown
+            Text = sShown
             ChangingText = False
         End Sub
 
         Protected Overrides Sub ValidateEditText()
+            Dim dTyped As Double
             UserEdit = False
-            Dim typed As Double
-            If Double.TryParse(Text, NumberStyles.Float, CultureInfo.CurrentCulture, typed) AndAlso
-               Not Double.IsInfinity(typed) AndAlso
-               (_outOfRangeMode = NumericOutOfRangeMode.CoerceToRange OrElse _range.Contains(typed)) Then
-                SetValue(typed)
+            If Double.TryParse(Text, NumberStyles.Float, CultureInfo.CurrentCulture, dTyped) Then
+                SetValue(dTyped)
             Else
                 UpdateEditText()
             End If
@@ -269,265 +175,192 @@ Namespace NationalInstruments.UI.WindowsForms
 
         Public Overrides Sub UpButton()
             If UserEdit Then ValidateEditText()
-            SetValue(_value + StepSize)
+            SetValue(dValue + If(CoercionMode = NumericCoercionMode.ToInterval, dInterval, 1))
             RaiseEvent UpButtonClicked(Me, EventArgs.Empty)
         End Sub
 
         Public Overrides Sub DownButton()
             If UserEdit Then ValidateEditText()
-            SetValue(_value - StepSize)
+            SetValue(dValue - If(CoercionMode = NumericCoercionMode.ToInterval, dInterval, 1))
             RaiseEvent DownButtonClicked(Me, EventArgs.Empty)
         End Sub
 
-        ' Mono's UpDownBase does not validate when its text box loses focus; the box forwards
-        ' LostFocus here, so the typed text is taken on leaving.
-        Protected Overrides Sub OnLostFocus(e As EventArgs)
+        ' Mono's UpDownBase takes typed text on Enter only; leaving the box takes it too.
+        Protected Overrides Sub OnLostFocus(ByVal e As EventArgs)
             If UserEdit Then ValidateEditText()
             MyBase.OnLostFocus(e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            _initializing = True
+            bInitializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            _initializing = False
-            _value = Coerce(_value)
-            UpdateEditText()
+            bInitializing = False
         End Sub
     End Class
 
-    ''' <summary>A lamp filled with OnColor when Value is True, OffColor when False.</summary>
+    ''' <summary>A square lamp in OnColor when Value is True, OffColor when False.</summary>
     Public Class Led
         Inherits Control
         Implements ISupportInitialize
 
-        Private _value As Boolean
-        Private _style As LedStyle = LedStyle.Round3D
-        Private _onColor As Color = Color.Lime
-        Private _offColor As Color = Color.DarkGreen
+        Private bValue As Boolean
+        Private cOn As Color = Color.Lime
+        Private cOff As Color = Color.DarkGreen
+        Public LedStyle As LedStyle = LedStyle.Square3D
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
-                     ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
             SetStyle(ControlStyles.Selectable, False)
-            TabStop = False
         End Sub
-
-        Protected Overrides ReadOnly Property DefaultSize As Size
-            Get
-                Return New Size(40, 40)
-            End Get
-        End Property
 
         Public Property Value As Boolean
             Get
-                Return _value
+                Return bValue
             End Get
-            Set(value As Boolean)
-                If value = _value Then Return
-                _value = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property LedStyle As LedStyle
-            Get
-                Return _style
-            End Get
-            Set(value As LedStyle)
-                _style = value
+            Set(ByVal value As Boolean)
+                bValue = value
                 Invalidate()
             End Set
         End Property
 
         Public Property OnColor As Color
             Get
-                Return _onColor
+                Return cOn
             End Get
-            Set(value As Color)
-                _onColor = value
+            Set(ByVal value As Color)
+                cOn = value
                 Invalidate()
             End Set
         End Property
 
         Public Property OffColor As Color
             Get
-                Return _offColor
+                Return cOff
             End Get
-            Set(value As Color)
-                _offColor = value
+            Set(ByVal value As Color)
+                cOff = value
                 Invalidate()
             End Set
         End Property
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            Dim r = ClientRectangle
-            If r.Width < 4 OrElse r.Height < 4 Then Return
-            Dim g = e.Graphics
-            Using b As New SolidBrush(If(_value, _onColor, _offColor))
-                Select Case _style
-                    Case LedStyle.Square, LedStyle.Square3D
-                        g.FillRectangle(b, r)
-                        If _style = LedStyle.Square3D Then
-                            ControlPaint.DrawBorder3D(g, r, Border3DStyle.Sunken)
-                        Else
-                            g.DrawRectangle(Pens.Black, r.X, r.Y, r.Width - 1, r.Height - 1)
-                        End If
-                    Case Else
-                        Dim side = Math.Min(r.Width, r.Height) - 2
-                        Dim c As New Rectangle(r.X + (r.Width - side) \ 2, r.Y + (r.Height - side) \ 2, side, side)
-                        g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-                        g.FillEllipse(b, c)
-                        Using p As New Pen(If(_style = LedStyle.Round3D, Color.DimGray, Color.Black), If(_style = LedStyle.Round3D, 2.0F, 1.0F))
-                            g.DrawEllipse(p, c)
-                        End Using
-                End Select
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            Using oBrush As New SolidBrush(If(bValue, cOn, cOff))
+                e.Graphics.FillRectangle(oBrush, ClientRectangle)
             End Using
+            ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, Border3DStyle.Sunken)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            Invalidate()
         End Sub
     End Class
 
     ''' <summary>
-    ''' A Boolean switch toggled by a click or the space bar. StateChanged is raised on every change
-    ''' of Value, by the user or by code, but not between BeginInit and EndInit.
+    ''' A Boolean switch that a click toggles. StateChanged is raised on every change of Value, by
+    ''' a click or by code, except between BeginInit and EndInit.
     ''' </summary>
-    <DefaultEvent("StateChanged")>
     Public Class Switch
         Inherits Control
         Implements ISupportInitialize
 
-        Private _value As Boolean
-        Private _style As SwitchStyle = SwitchStyle.VerticalSlide
-        Private _onColor As Color = Color.Lime
-        Private _offColor As Color = Color.DarkGreen
-        Private _initializing As Boolean
+        Private bValue As Boolean
+        Private cOn As Color = Color.Lime
+        Private cOff As Color = Color.DarkGreen
+        Private oStyle As SwitchStyle = SwitchStyle.VerticalSlide
+        Private bInitializing As Boolean
 
-        Public Event StateChanged As EventHandler(Of ActionEventArgs)
+        Public Event StateChanged(ByVal sender As Object, ByVal e As ActionEventArgs)
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
-                     ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
-            ' Every click toggles, even two in quick succession.
+            ' Every click toggles, two quick ones too.
             SetStyle(ControlStyles.StandardDoubleClick, False)
         End Sub
 
-        Protected Overrides ReadOnly Property DefaultSize As Size
-            Get
-                Return New Size(50, 80)
-            End Get
-        End Property
-
         Public Property Value As Boolean
             Get
-                Return _value
+                Return bValue
             End Get
-            Set(value As Boolean)
-                If value = _value Then Return
-                _value = value
+            Set(ByVal value As Boolean)
+                If value = bValue Then Return
+                bValue = value
                 Invalidate()
-                If Not _initializing Then RaiseEvent StateChanged(Me, New ActionEventArgs())
+                If Not bInitializing Then RaiseEvent StateChanged(Me, New ActionEventArgs)
             End Set
         End Property
 
         Public Property SwitchStyle As SwitchStyle
             Get
-                Return _style
+                Return oStyle
             End Get
-            Set(value As SwitchStyle)
-                _style = value
+            Set(ByVal value As SwitchStyle)
+                oStyle = value
                 Invalidate()
             End Set
         End Property
 
         Public Property OnColor As Color
             Get
-                Return _onColor
+                Return cOn
             End Get
-            Set(value As Color)
-                _onColor = value
+            Set(ByVal value As Color)
+                cOn = value
                 Invalidate()
             End Set
         End Property
 
         Public Property OffColor As Color
             Get
-                Return _offColor
+                Return cOff
             End Get
-            Set(value As Color)
-                _offColor = value
+            Set(ByVal value As Color)
+                cOff = value
                 Invalidate()
             End Set
         End Property
 
-        Protected Overrides Sub OnClick(e As EventArgs)
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
-            Value = Not _value
+            Value = Not bValue
         End Sub
 
-        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            MyBase.OnKeyDown(e)
-            If e.KeyCode = Keys.Space AndAlso Not e.Handled Then Value = Not _value
-        End Sub
-
-        Protected Overrides Sub OnEnabledChanged(e As EventArgs)
+        Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
             MyBase.OnEnabledChanged(e)
             Invalidate()
         End Sub
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            Dim r = ClientRectangle
-            If r.Width < 8 OrElse r.Height < 8 Then Return
-            Dim g = e.Graphics
-            Dim fill = If(_value, _onColor, _offColor)
-            ' Disabled: the lamp colour is washed halfway towards grey.
-            If Not Enabled Then fill = Color.FromArgb((fill.R + 160) \ 2, (fill.G + 160) \ 2, (fill.B + 160) \ 2)
-            Using b As New SolidBrush(fill)
-                If _style = SwitchStyle.PushButton Then
-                    Dim btn = Rectangle.Inflate(r, -3, -3)
-                    g.FillRectangle(b, btn)
-                    ControlPaint.DrawBorder3D(g, btn, If(_value, Border3DStyle.Sunken, Border3DStyle.Raised))
+        ''' <summary>
+        ''' PushButton: a button in the lamp colour, pressed in when on. VerticalSlide: a slot
+        ''' with the thumb at the top when on, at the bottom when off. Washed out when disabled.
+        ''' </summary>
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            Dim r As Rectangle = ClientRectangle
+            Dim cFill As Color = If(bValue, cOn, cOff)
+            If Not Enabled Then cFill = Color.FromArgb((cFill.R + 160) \ 2, (cFill.G + 160) \ 2, (cFill.B + 160) \ 2)
+            Using oBrush As New SolidBrush(cFill)
+                If oStyle = SwitchStyle.PushButton Then
+                    r.Inflate(-3, -3)
+                    e.Graphics.FillRectangle(oBrush, r)
+                    ControlPaint.DrawBorder3D(e.Graphics, r, If(bValue, Border3DStyle.Sunken, Border3DStyle.Raised))
                 Else
-                    Dim slotW = Math.Max(4, r.Width \ 6)
-                    Dim slot As New Rectangle(r.X + (r.Width - slotW) \ 2, r.Y + 4, slotW, r.Height - 8)
-                    g.FillRectangle(Brushes.Black, slot)
-                    ControlPaint.DrawBorder3D(g, slot, Border3DStyle.Sunken)
-                    Dim thumbW = Math.Max(slotW + 6, r.Width * 3 \ 5)
-                    Dim thumbH = Math.Max(6, r.Height * 3 \ 10)
-                    Dim thumbY = If(_value, r.Y + 2, r.Bottom - thumbH - 2)
-                    Dim thumb As New Rectangle(r.X + (r.Width - thumbW) \ 2, thumbY, thumbW, thumbH)
-                    g.FillRectangle(b, thumb)
-                    ControlPaint.DrawBorder3D(g, thumb, Border3DStyle.Raised)
+                    Dim oSlot As New Rectangle(r.Width * 5 \ 12, 4, r.Width \ 6, r.Height - 8)
+                    e.Graphics.FillRectangle(Brushes.Black, oSlot)
+                    ControlPaint.DrawBorder3D(e.Graphics, oSlot, Border3DStyle.Sunken)
+                    Dim oThumb As New Rectangle(r.Width \ 5, If(bValue, 2, r.Height * 7 \ 10 - 2), r.Width * 3 \ 5, r.Height * 3 \ 10)
+                    e.Graphics.FillRectangle(oBrush, oThumb)
+                    ControlPaint.DrawBorder3D(e.Graphics, oThumb, Border3DStyle.Raised)
                 End If
             End Using
-            If Focused AndAlso ShowFocusCues Then ControlPaint.DrawFocusRectangle(g, Rectangle.Inflate(r, -1, -1))
-        End Sub
-
-        Protected Overrides Sub OnGotFocus(e As EventArgs)
-            MyBase.OnGotFocus(e)
-            Invalidate()
-        End Sub
-
-        Protected Overrides Sub OnLostFocus(e As EventArgs)
-            MyBase.OnLostFocus(e)
-            Invalidate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            _initializing = True
+            bInitializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            _initializing = False
-            Invalidate()
+            bInitializing = False
         End Sub
     End Class
 
