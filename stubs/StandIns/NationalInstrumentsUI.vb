@@ -200,29 +200,15 @@ Namespace NationalInstruments.UI.WindowsForms
         End Sub
     End Class
 
-    ''' <summary>A square lamp in OnColor when Value is True, OffColor when False.</summary>
-    Public Class Led
+    ''' <summary>What Led and Switch share: a Boolean shown in OnColor or OffColor.</summary>
+    Public MustInherit Class OnOffControl
         Inherits Control
         Implements ISupportInitialize
 
-        Private bValue As Boolean
-        Private cOn As Color = Color.Lime
-        Private cOff As Color = Color.DarkGreen
-        Public LedStyle As LedStyle = LedStyle.Square3D
-
-        Public Sub New()
-            SetStyle(ControlStyles.Selectable, False)
-        End Sub
-
-        Public Property Value As Boolean
-            Get
-                Return bValue
-            End Get
-            Set(ByVal value As Boolean)
-                bValue = value
-                Invalidate()
-            End Set
-        End Property
+        Protected bValue As Boolean
+        Protected cOn As Color = Color.Lime
+        Protected cOff As Color = Color.DarkGreen
+        Protected bInitializing As Boolean
 
         Public Property OnColor As Color
             Get
@@ -244,6 +230,35 @@ Namespace NationalInstruments.UI.WindowsForms
             End Set
         End Property
 
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            bInitializing = True
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            bInitializing = False
+        End Sub
+    End Class
+
+    ''' <summary>A square lamp in OnColor when Value is True, OffColor when False.</summary>
+    Public Class Led
+        Inherits OnOffControl
+
+        Public LedStyle As LedStyle = LedStyle.Square3D
+
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+
+        Public Property Value As Boolean
+            Get
+                Return bValue
+            End Get
+            Set(ByVal value As Boolean)
+                bValue = value
+                Invalidate()
+            End Set
+        End Property
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Using oBrush As New SolidBrush(If(bValue, cOn, cOff))
                 e.Graphics.FillRectangle(oBrush, ClientRectangle)
@@ -251,11 +266,6 @@ Namespace NationalInstruments.UI.WindowsForms
             ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, Border3DStyle.Sunken)
         End Sub
 
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>
@@ -263,14 +273,9 @@ Namespace NationalInstruments.UI.WindowsForms
     ''' a click or by code, except between BeginInit and EndInit.
     ''' </summary>
     Public Class Switch
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits OnOffControl
 
-        Private bValue As Boolean
-        Private cOn As Color = Color.Lime
-        Private cOff As Color = Color.DarkGreen
         Private oStyle As SwitchStyle = SwitchStyle.VerticalSlide
-        Private bInitializing As Boolean
 
         Public Event StateChanged(ByVal sender As Object, ByVal e As ActionEventArgs)
 
@@ -297,26 +302,6 @@ Namespace NationalInstruments.UI.WindowsForms
             End Get
             Set(ByVal value As SwitchStyle)
                 oStyle = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property OnColor As Color
-            Get
-                Return cOn
-            End Get
-            Set(ByVal value As Color)
-                cOn = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property OffColor As Color
-            Get
-                Return cOff
-            End Get
-            Set(ByVal value As Color)
-                cOff = value
                 Invalidate()
             End Set
         End Property
@@ -355,13 +340,6 @@ Namespace NationalInstruments.UI.WindowsForms
             End Using
         End Sub
 
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            bInitializing = True
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-            bInitializing = False
-        End Sub
     End Class
 
 End Namespace
