@@ -21,7 +21,7 @@ Public Class DialogTests
                    ' Back from the dialog the main window polls again: a delay lights DLY.
                    Assert.True(oMain.Enabled)
                    Assert.True(WaitFor(Function() oMain.Led3.Value))
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -48,7 +48,7 @@ Public Class DialogTests
                    AssertPsu(oSim, "CURR:SLEW:FALL?", "+9.999")
                    ' Mode 2 lights VSR.
                    Assert.True(WaitFor(Function() oMain.Led1.Value))
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -79,7 +79,7 @@ Public Class DialogTests
                    Assert.Equal("10.0.0.7", sIPAfterEscape)
                    Assert.Equal("psu-sim", sHostAfterEscape)
                    AssertPsu(oSim, "SYST:COMM:LAN:DHCP?", "1")
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -111,7 +111,7 @@ Public Class DialogTests
                    Connect(oMain)
                    Assert.Equal("Voltage(Ext-V)", oMain.rangeMinimumLabel.Text)
                    Assert.False(oMain.rangeVoltage.Enabled)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -145,7 +145,7 @@ Public Class DialogTests
                    oMain.btnAbout.PerformClick()
                    Assert.Equal("Version 1.2.5.8", sVersion)
                    Assert.Equal("Firmware 1.00", sFirmware)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub

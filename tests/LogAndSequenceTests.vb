@@ -36,7 +36,7 @@ Public Class LogAndSequenceTests
                    Assert.Same(oLog, oMain.oDataLog)
                    Assert.True(oLog.Visible)
                    oLog.btnClose.PerformClick()
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
         File.Delete(sFile)
@@ -56,7 +56,7 @@ Public Class LogAndSequenceTests
                    Assert.Empty(oLog.lstLog.Items)
                    Assert.False(File.Exists(oLog.txtFile.Text))
                    oLog.btnClose.PerformClick()
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
     End Sub
 
@@ -76,7 +76,7 @@ Public Class LogAndSequenceTests
                    oMain.btnScriptEditor.PerformClick()
                    Assert.Equal("VOLT 5" & vbCrLf & "OUTP 1" & vbCrLf & "VOLT? -> +5.00" & vbCrLf & "MEAS:VOLT? -> +5.00" & vbCrLf, sOutput)
                    Assert.True(WaitFor(Function() oMain.txtDispVolt.Text = "+5.00" And oMain.swOutput.Value))
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -88,7 +88,7 @@ Public Class LogAndSequenceTests
                    Try
                        Dim oMain As MainForm1 = StartMain()
                        Assert.False(oMain.btnScriptEditor.Visible)
-                       Close(oMain)
+                       oMain.Close()
                    Finally
                        Global.psuapp.My.MySettings.Default.SeqAcive = True
                    End Try

@@ -14,7 +14,7 @@ Public Class MainWindowTests
                    Assert.False(oMain.swOutput.Enabled)
                    Assert.True(oMain.btnConnCfg.Enabled)
                    Assert.True(oMain.btnScriptEditor.Visible)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
     End Sub
 
@@ -34,7 +34,7 @@ Public Class MainWindowTests
                    Assert.True(oMain.rangeVoltage.Enabled)
                    Assert.True(oMain.btnLANCfg.Enabled)
                    Assert.True(oMain.swBleeder.Value)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -52,7 +52,7 @@ Public Class MainWindowTests
                    Assert.False(oMain.oConn.bDevConnected)
                    Assert.EndsWith(" Disconnected", oMain.Text)
                    Assert.False(oMain.rangeVoltage.Enabled)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
     End Sub
 
@@ -76,7 +76,7 @@ Public Class MainWindowTests
                    Assert.Equal(2, oMain.oConn.iConnedMode)
                    Assert.False(oMain.btnLANCfg.Enabled)
                    Assert.True(oMain.btnIVCfg.Enabled)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -110,7 +110,7 @@ Public Class MainWindowTests
                    oSim.Handle("CURR 0.3")
                    Assert.True(WaitFor(Function() oMain.Led4.Value And Not oMain.Led2.Value))
                    Assert.True(WaitFor(Function() oMain.rangeCurrent.Value = 0.3))
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -132,7 +132,7 @@ Public Class MainWindowTests
                    oMain.swOutput.Value = False
                    Sent(oMain)
                    AssertPsu(oSim, "OUTP?", "0")
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -156,7 +156,7 @@ Public Class MainWindowTests
                    Assert.Equal("OVP ERROR!", sType)
                    AssertPsu(oSim, "STAT:QUES:COND?", "0")
                    Assert.True(WaitFor(Function() Not oMain.swOutput.Value))
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub
@@ -186,7 +186,7 @@ Public Class MainWindowTests
                    AssertPsu(oSim, "STAT:QUES:COND?", "0")
                    Pump(1000)
                    Assert.Equal(2, aShown.Count)
-                   Close(oMain)
+                   oMain.Close()
                End Sub)
         oSim.Stop()
     End Sub

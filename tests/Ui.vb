@@ -126,9 +126,4 @@ Public Module Ui
         WaitFor(Function() oSim.Handle(sQuery) = sExpected, 2000)
         Assert.Equal(sExpected, oSim.Handle(sQuery))
     End Sub
-
-    ''' <summary>Closes the main window as a user would; it closes the session.</summary>
-    Public Sub Close(ByVal oMain As MainForm1)
-        oMain.Close()
-    End Sub
 End Module
