@@ -84,13 +84,13 @@ Public Class LogAndSequenceTests
     <Fact>
     Public Sub SequenceEditorButtonIsHiddenWhenSwitchedOff()
         Ui.Run(Sub()
-                   Global.psuapp.My.MySettings.Default.SeqAcive = False
+                   Global.psuapp.My.MySettings.Default("SeqAcive") = False
                    Try
                        Dim oMain As MainForm1 = StartMain()
                        Assert.False(oMain.btnScriptEditor.Visible)
                        oMain.Close()
                    Finally
-                       Global.psuapp.My.MySettings.Default.SeqAcive = True
+                       Global.psuapp.My.MySettings.Default("SeqAcive") = True
                    End Try
                End Sub)
     End Sub

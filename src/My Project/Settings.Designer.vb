@@ -14,15 +14,12 @@ Namespace My
         ''' <summary>
         ''' Shows the Sequence Editor button on the main window.
         ''' </summary>
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("True")> _
-        Public Property SeqAcive() As Boolean
+        Public ReadOnly Property SeqAcive() As Boolean
             Get
                 Return CType(Me("SeqAcive"), Boolean)
             End Get
-            Set(ByVal value As Boolean)
-                Me("SeqAcive") = value
-            End Set
         End Property
     End Class
 
