@@ -309,7 +309,7 @@ Partial Class FrmGPIBCfg
         Me.cboDatabits.Name = "cboDatabits"
         Me.cboDatabits.Size = New System.Drawing.Size(48, 23)
         Me.cboDatabits.TabIndex = 53
-        Me.cboDatabits.Text = "1 bit"
+        Me.cboDatabits.Text = "8 bits"
         Me.cboDatabits.Visible = False
         '
         'rdoRs232

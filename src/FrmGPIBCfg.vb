@@ -7,11 +7,11 @@ Public Class FrmGPIBCfg
     Private sDatabits As String = ""
     Public sComSetting As String = ""
     ''' <summary>
-    ''' Runs on every activation, not just the first, so the controls are reloaded from
-    ''' sResourceString each time the dialog is shown. Setting the numeric values fires their
-    ''' AfterChangeValue handlers, which also pick the radio button.
+    ''' Runs when the dialog is first shown, not on a later activation, so the controls are loaded
+    ''' from sResourceString without undoing the user's edits. Setting the numeric values fires
+    ''' their AfterChangeValue handlers, which also pick the radio button.
     ''' </summary>
-    Private Sub FrmGPIBCfg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmGPIBCfg_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If sResourceString <> "" Then
             Dim aary() As String, sTemp As String
             Dim aaary() As String, iFind As Integer
@@ -22,7 +22,7 @@ Public Class FrmGPIBCfg
                     ' Takes the text after the four characters of "ASRL", so "ASRL12" gives "12".
                     sTemp = Mid(aary(0), 5)
                     numUsbCommNo.Value = Val(sTemp)
-                    rdoUSB.Checked = True
+                    If sComSetting = "" Then rdoUSB.Checked = True Else rdoRs232.Checked = True
                 Else
                     If InStr(aary(0), "TCPIP") > 0 Then
                         aaary = Split(aary(1), ".")
@@ -32,6 +32,7 @@ Public Class FrmGPIBCfg
                         numIP4.Value = aaary(3)
                         rdoIP.Checked = True
                     Else
+                        rangeBPIBAddr.Value = Val(aary(1))
                         rdoGPIB.Checked = True
                     End If
                 End If

@@ -25,6 +25,11 @@ Public Class MainForm1
     ''' device limits.
     ''' </summary>
     Dim iVolDigi As Integer = 2, iCurrDigi As Integer = 2, iResDigi As Integer = 2
+    ''' <summary>
+    ''' False while DoQryInit found an external control source; the setpoint editors then stay
+    ''' disabled whenever the controls are enabled again.
+    ''' </summary>
+    Dim bModeEnable As Boolean = True
 
     Private Sub initForm()
         ' Val returns 0 for a non-numeric reply, so a failed MIN or MAX query becomes a bound of
@@ -104,7 +109,8 @@ Public Class MainForm1
 
     ''' <summary>
     ''' The controls are enabled only while the device is connected and the data-log window is not
-    ''' visible. LAN config is additionally disabled when iConnedMode is 2.
+    ''' visible. LAN config is additionally disabled when iConnedMode is 2, and the setpoint editors
+    ''' while a control source is external.
     ''' </summary>
     Private Sub SetupControlState(ByVal bConnected As Boolean)
         Dim bDataLogVisible As Boolean = True
@@ -122,11 +128,11 @@ Public Class MainForm1
         btnIVCfg.Enabled = bConnected And bDataLogVisible
         btnSysInfo.Enabled = bConnected And bDataLogVisible
         btnOuputDelayCfg.Enabled = bConnected And bDataLogVisible
-        rangeVoltage.Enabled = bConnected And bDataLogVisible
-        rangeCurrent.Enabled = bConnected And bDataLogVisible
-        rangeOVP.Enabled = bConnected And bDataLogVisible
-        rangeOCP.Enabled = bConnected And bDataLogVisible
-        rangeResister.Enabled = bConnected And bDataLogVisible
+        rangeVoltage.Enabled = bConnected And bDataLogVisible And bModeEnable
+        rangeCurrent.Enabled = bConnected And bDataLogVisible And bModeEnable
+        rangeOVP.Enabled = bConnected And bDataLogVisible And bModeEnable
+        rangeOCP.Enabled = bConnected And bDataLogVisible And bModeEnable
+        rangeResister.Enabled = bConnected And bDataLogVisible And bModeEnable
         swOutput.Enabled = bConnected And bDataLogVisible
         swBleeder.Enabled = bConnected And bDataLogVisible
         swBuzzer.Enabled = bConnected And bDataLogVisible
@@ -209,7 +215,7 @@ Public Class MainForm1
         ' These replies are converted implicitly to Integer, so a non-numeric reply throws here.
         Dim iCtrlVolt As Integer = oConn.getCmd(cmdQryConfVoltCtrl)
         Dim iCtrlCurr As Integer = oConn.getCmd(cmdQryConfCurrCtrl)
-        Dim bModeEnable As Boolean = True
+        bModeEnable = True
 
         ' A non-zero control source for either voltage or current disables all five setpoint
         ' editors.
@@ -267,12 +273,13 @@ Public Class MainForm1
                 Select Case iCase
                     Case 0
                         sErrMsg = oConn.getCmd("STAT:QUES:COND?")
-                        ' iCount only advances from slot 0 when no questionable bit is set. Any
-                        ' other reply, numeric or not, keeps the next tick on slot 0, so the
-                        ' status is re-read after each error dialog closes. Wrapping at 10000
-                        ' keeps the counter bounded. 10000 is itself slot 0, so slot 0 runs twice
-                        ' on the wrap.
-                        If (sErrMsg = "0") Or (sErrMsg = "+0") Then
+                        ' iCount advances from slot 0 unless a bit that opens the error form is
+                        ' set (bits 0, 1, 3, 4, 8, 9, 11 and 12: &H1B1B). Such a bit keeps the
+                        ' next tick on slot 0, so the status is re-read after each error dialog
+                        ' closes; other bits or a non-numeric reply do not stop the readings.
+                        ' Wrapping at 10000 keeps the counter bounded. 10000 is itself slot 0, so
+                        ' slot 0 runs twice on the wrap.
+                        If Not IsNumeric(sErrMsg) OrElse (CInt(sErrMsg) And &H1B1B) = 0 Then
                             iCount = iCount + 1
                             If (iCount > 10000) Then
                                 iCount = 0
@@ -293,7 +300,7 @@ Public Class MainForm1
                             If (i = 1) Then
                                 CallCleanErrForm(2)
                             End If
-                            j = (j - i) / 4
+                            j = (j - i) \ 4
                             i = j Mod 2
                             If (i = 1) Then
                                 CallCleanErrForm(5)
@@ -303,7 +310,7 @@ Public Class MainForm1
                             If (i = 1) Then
                                 CallCleanErrForm(3)
                             End If
-                            j = (j - i) / 16
+                            j = (j - i) \ 16
                             i = j Mod 2
                             If (i = 1) Then
                                 CallCleanErrForm(1)
@@ -313,7 +320,7 @@ Public Class MainForm1
                             If (i = 1) Then
                                 CallCleanErrForm(2)
                             End If
-                            j = (j - i) / 4
+                            j = (j - i) \ 4
                             i = j Mod 2
                             If (i = 1) Then
                                 CallCleanErrForm(4)
@@ -484,12 +491,14 @@ Public Class MainForm1
         End If
         oErrFrm = New frmError(Me, oConn, iMode)
         oErrFrm.ShowDialog()
+        oErrFrm.Dispose()
         TimerQuery.Enabled = bTimerEnb
     End Sub
 
     Private Sub swBleeder_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swBleeder.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetConfBleederStat + IIf(swBleeder.Value, "1", "0")
     End Sub
@@ -497,6 +506,7 @@ Public Class MainForm1
     Private Sub swBuzzer_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swBuzzer.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetConfBeepStat + IIf(swBuzzer.Value, "1", "0")
     End Sub
@@ -509,6 +519,7 @@ Public Class MainForm1
     Private Sub swOutput_StateChanged(ByVal sender As Object, ByVal e As NationalInstruments.UI.ActionEventArgs) Handles swOutput.StateChanged
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetOutp + IIf(swOutput.Value, "1", "0")
         bOutputMode = swOutput.Value
@@ -523,12 +534,13 @@ Public Class MainForm1
     End Sub
 
     ''' <summary>
-    ''' txtSendBuffer is a single-slot outgoing command. Assigning to it replaces any command that
-    ''' has not been sent yet, and the next timer tick sends it.
+    ''' txtSendBuffer is a single-slot outgoing command, and the next timer tick sends it. A command
+    ''' still waiting is let out first: after the sleep, DoEvents runs the timer tick that is due.
     ''' </summary>
     Private Sub rangeVoltage_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeVoltage.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetVolt + rangeVoltage.Value.ToString
     End Sub
@@ -536,6 +548,7 @@ Public Class MainForm1
     Private Sub rangeCurrent_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeCurrent.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetCurr + rangeCurrent.Value.ToString
     End Sub
@@ -543,6 +556,7 @@ Public Class MainForm1
     Private Sub rangeOVP_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeOVP.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetVoltProt + rangeOVP.Value.ToString
     End Sub
@@ -550,6 +564,7 @@ Public Class MainForm1
     Private Sub rangeOCP_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeOCP.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetCurrProt + rangeOCP.Value.ToString
     End Sub
@@ -557,6 +572,7 @@ Public Class MainForm1
     Private Sub rangeResister_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeResister.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
+            System.Windows.Forms.Application.DoEvents()
         End If
         txtSendBuffer.Text = cmdSetRes + rangeResister.Value.ToString
     End Sub
@@ -593,7 +609,7 @@ Public Class MainForm1
 
     ''' <summary>
     ''' bFlag = False disables every control. bFlag = True re-enables them only if the device is
-    ''' connected.
+    ''' connected, and the setpoint editors only if no control source is external.
     ''' </summary>
     Public Sub DataLogDisable(ByVal bFlag As Boolean)
         btnPwrOnCfg.Enabled = bFlag And bConnected
@@ -602,11 +618,11 @@ Public Class MainForm1
         btnSysInfo.Enabled = bFlag And bConnected
         btnOuputDelayCfg.Enabled = bFlag And bConnected
         btnScriptEditor.Enabled = bFlag And bConnected
-        rangeVoltage.Enabled = bFlag And bConnected
-        rangeCurrent.Enabled = bFlag And bConnected
-        rangeOVP.Enabled = bFlag And bConnected
-        rangeOCP.Enabled = bFlag And bConnected
-        rangeResister.Enabled = bFlag And bConnected
+        rangeVoltage.Enabled = bFlag And bConnected And bModeEnable
+        rangeCurrent.Enabled = bFlag And bConnected And bModeEnable
+        rangeOVP.Enabled = bFlag And bConnected And bModeEnable
+        rangeOCP.Enabled = bFlag And bConnected And bModeEnable
+        rangeResister.Enabled = bFlag And bConnected And bModeEnable
         swBleeder.Enabled = bFlag And bConnected
         swBuzzer.Enabled = bFlag And bConnected
         swOutput.Enabled = bFlag And bConnected

@@ -59,8 +59,9 @@ Public Class frmIVCfg
             rangeVolSlewUp.Range = rangeV
 
             sVolSlewUp = oConn.getCmd(cmdQryVoltSlewRis)
-            ' Unlike Val above, CType raises InvalidCastException when the reply is not numeric.
-            rangeVolSlewUp.Value = CType(sVolSlewUp, Double)
+            ' A reply that is not a number (an error, or none) leaves the box as it was; CType
+            ' would raise InvalidCastException on it.
+            If IsNumeric(sVolSlewUp) Then rangeVolSlewUp.Value = CType(sVolSlewUp, Double)
 
             'voltage slewrate down
             rangeV = New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryVoltSlewFallMin)), Double), _
@@ -69,7 +70,7 @@ Public Class frmIVCfg
             rangeVolSlewDown.Range = rangeV
 
             sVolSlewDown = oConn.getCmd(cmdQryVoltSlewFall)
-            rangeVolSlewDown.Value = CType(sVolSlewDown, Double)
+            If IsNumeric(sVolSlewDown) Then rangeVolSlewDown.Value = CType(sVolSlewDown, Double)
 
             'current slewrate up
             rangeV = New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryCurrSlewRisMin)), Double), _
@@ -78,7 +79,7 @@ Public Class frmIVCfg
             rangeCurrSlewUp.Range = rangeV
 
             sCurrSlewUp = oConn.getCmd(cmdQryCurrSlewRis)
-            rangeCurrSlewUp.Value = CType(sCurrSlewUp, Double)
+            If IsNumeric(sCurrSlewUp) Then rangeCurrSlewUp.Value = CType(sCurrSlewUp, Double)
 
 
             'current slewrate down
@@ -88,7 +89,7 @@ Public Class frmIVCfg
             rangeCurrSlewDown.Range = rangeV
 
             sCurrSlewDown = oConn.getCmd(cmdQryCurrSlewFall)
-            rangeCurrSlewDown.Value = CType(sCurrSlewDown, Double)
+            If IsNumeric(sCurrSlewDown) Then rangeCurrSlewDown.Value = CType(sCurrSlewDown, Double)
 
         End If
     End Sub
@@ -107,8 +108,9 @@ Public Class frmIVCfg
 
     End Sub
     Private Sub optCVHS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCVHS.CheckedChanged
-        ' Only changes made while the form is visible are sent to the instrument.
-        If Me.Visible Then
+        ' Only changes made while the form is visible are sent to the instrument, and only by the
+        ' button that became checked, not by the one that lost its check.
+        If Me.Visible And optCVHS.Checked Then
 
             oConn.sendCmd(cmdSetOutpMode & " CVHS")
 
@@ -117,7 +119,7 @@ Public Class frmIVCfg
         End If
     End Sub
     Private Sub optCCHS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCCHS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And optCCHS.Checked Then
 
             oConn.sendCmd(cmdSetOutpMode & " CCHS")
 
@@ -125,7 +127,7 @@ Public Class frmIVCfg
         End If
     End Sub
     Private Sub optCVLS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCVLS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And optCVLS.Checked Then
 
             oConn.sendCmd(cmdSetOutpMode & " CVLS")
 
@@ -133,7 +135,7 @@ Public Class frmIVCfg
         End If
     End Sub
     Private Sub optCCLS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCCLS.CheckedChanged
-        If Me.Visible Then
+        If Me.Visible And optCCLS.Checked Then
 
             oConn.sendCmd(cmdSetOutpMode & " CCLS")
 

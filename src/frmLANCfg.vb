@@ -226,10 +226,10 @@ Public Class frmLANCfg
         ' Setting Checked from code (DoQryInit, or the reset below) also raises this event. This
         ' guard stops the values read during Load from being sent back, because the form is not
         ' yet visible then. A Refresh while shown does pass the guard.
-        If Me.Visible = True Then
-            ' CheckedChanged fires both when this button is checked and when its partner unchecks
-            ' it. This handler sends 1 in either case. The same holds for every radio handler
-            ' below.
+        ' CheckedChanged fires both when this button is checked and when its partner unchecks it;
+        ' only the checked one sends. In output mode both reset from the kept value. The same
+        ' holds for every radio handler below.
+        If Me.Visible = True And (rdoLanEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 oConn.sendCmd(cmdSetCommEnableLan & " 1,LAN")
                 iLanEnable = 1
@@ -248,7 +248,7 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoLanDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoLanDisable.CheckedChanged
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoLanDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 oConn.sendCmd(cmdSetCommEnableLan & " 0,LAN")
                 iLanEnable = 0
@@ -266,7 +266,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoDHCPEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoDHCPEnable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoDHCPEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommLanDhcp & " 1"
                 oConn.sendCmd(sCmd)
@@ -285,7 +285,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoDHCPDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoDHCPDisable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoDHCPDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommLanDhcp & " 0"
                 oConn.sendCmd(sCmd)
@@ -354,7 +354,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoSocketEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoSocketEnable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoSocketEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommEnableSock & " 1"
                 oConn.sendCmd(sCmd)
@@ -373,7 +373,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoSocketDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoSocketDisable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoSocketDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommEnableSock & " 0"
                 oConn.sendCmd(sCmd)
@@ -392,7 +392,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoWebEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWebEnable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoWebEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommEnableWeb & " 1"
                 oConn.sendCmd(sCmd)
@@ -411,7 +411,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoWebDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWebDisable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoWebDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommEnableWeb & " 0"
                 oConn.sendCmd(sCmd)
@@ -430,7 +430,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoPasswordEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoPasswordEnable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoPasswordEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommLanWebPact & " 1"
                 oConn.sendCmd(sCmd)
@@ -449,7 +449,7 @@ Public Class frmLANCfg
     ''' <remarks></remarks>
     Private Sub rdoPasswordDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoPasswordDisable.CheckedChanged
         Dim sCmd As String
-        If Me.Visible = True Then
+        If Me.Visible = True And (rdoPasswordDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
                 sCmd = cmdSetCommLanWebPact & " 0"
                 oConn.sendCmd(sCmd)
@@ -485,19 +485,21 @@ Public Class frmLANCfg
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Return
                 If Not oParent.bOutputMode Then
-                    ' Only the presence of a dot picks the path. Any text containing one, host
-                    ' name included, must pass the four-octet check before it is sent.
-                    If InStr(txtBox.Text, ".") > 0 Then 'For valid IP address
+                    ' The address boxes (IP, mask, gateway, DNS) must pass the four-octet check
+                    ' before they are sent; host name, MAC and password take any text.
+                    If sCmd = cmdSetCommLanIpad Or sCmd = cmdSetCommLanSmas Or sCmd = cmdSetCommLanGate Or sCmd = cmdSetCommLanDns Then 'For valid IP address
                         bRtn = chkIPFmt(txtBox.Text)
                         If bRtn Then
                             ' Addresses go out trimmed and wrapped in double quotes. If the check
-                            ' fails, nothing is sent, but the box still turns white below.
+                            ' fails, nothing is sent and the box stays yellow.
                             oConn.sendCmd(sCmd + """" + txtBox.Text.trim + """") 'Use Trim function to remove the leading & trailing white space, tabs, carriage returns, etc.
                             sOld = txtBox.Text
+                        Else
+                            Exit Sub
                         End If
                     Else 'valid for non-IP address
-                        ' Text without a dot is sent as typed, with no quotes and no trimming,
-                        ' straight after the command.
+                        ' Other text is sent as typed, with no quotes and no trimming, straight
+                        ' after the command.
                         oConn.sendCmd(sCmd + txtBox.Text)
                         sOld = txtBox.Text
                     End If

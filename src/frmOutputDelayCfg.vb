@@ -7,7 +7,7 @@ Public Class frmOutputDelayCfg
 
     Public ReadOnly Property bDlyFlag() As Boolean
         Get
-            ' This reflects only the last queried or kept values, not unsaved edits in the boxes.
+            ' This reflects the last queried values, or those kept when OK was pressed.
             ' Val turns a non-numeric reply into 0, which counts as no delay.
             If (Val(sOnDelay) <> 0) Or (Val(sOffDelay) <> 0) Then
                 bDlyFlag = True
@@ -61,6 +61,8 @@ Public Class frmOutputDelayCfg
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The form is hidden, not closed, so the same instance and its values can be shown again.
+        ' The boxes' values, sent as they changed, are kept for bDlyFlag.
+        DoKeepSetting()
         ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.
         Me.DialogResult = DialogResult.OK
         Me.Hide()

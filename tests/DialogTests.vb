@@ -30,6 +30,8 @@ Public Class DialogTests
     Public Sub IVConfigReadsAndSendsModeAndSlewRates()
         Dim oSim As Simulator = StartPsu()
         oSim.Handle("OUTP:MODE CCHS")
+        ' The falling voltage slew rate gets an empty reply; the dialog opens all the same.
+        CType(GetType(Simulator).GetField("oNum", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oSim), System.Collections.IDictionary).Remove("VOLT:SLEW:FALL")
         Ui.Run(Sub()
                    Dim oMain As MainForm1 = StartMain()
                    Connect(oMain)
@@ -59,7 +61,7 @@ Public Class DialogTests
         Ui.Run(Sub()
                    Dim oMain As MainForm1 = StartMain()
                    Connect(oMain)
-                   Dim sRead, sIPAfterEscape, sHostAfterEscape As String
+                   Dim sRead, sIPAfterEscape, sHostAfterEscape As String, aSent() As String = Nothing
                    OnDialog(Of frmLANCfg)(Sub(oDlg)
                                               sRead = oDlg.txtIPAddr.Text
                                               oDlg.txtIPAddr.Text = "10.0.0.7"
@@ -71,6 +73,10 @@ Public Class DialogTests
                                               Key(oDlg.txtHostName, Keys.Escape)
                                               sHostAfterEscape = oDlg.txtHostName.Text
                                               oDlg.rdoDHCPEnable.Checked = True
+                                              oSim.Received = New List(Of String)
+                                              oDlg.rdoLanDisable.Checked = True
+                                              AssertPsu(oSim, "SYST:COMM:ENAB? LAN", "0")
+                                              aSent = oSim.Received.ToArray()
                                               oDlg.Button1.PerformClick()
                                           End Sub)
                    oMain.btnLANCfg.PerformClick()
@@ -79,6 +85,8 @@ Public Class DialogTests
                    Assert.Equal("10.0.0.7", sIPAfterEscape)
                    Assert.Equal("psu-sim", sHostAfterEscape)
                    AssertPsu(oSim, "SYST:COMM:LAN:DHCP?", "1")
+                   ' Disable sends its own command only, not Enable's as well.
+                   Assert.DoesNotContain("SYST:COMM:ENAB 1,LAN", aSent)
                    oMain.Close()
                End Sub)
         oSim.Stop()
@@ -110,6 +118,9 @@ Public Class DialogTests
                    Activated(oMain)
                    Connect(oMain)
                    Assert.Equal("Voltage(Ext-V)", oMain.rangeMinimumLabel.Text)
+                   Assert.False(oMain.rangeVoltage.Enabled)
+                   ' Back from another window they stay locked.
+                   Activated(oMain)
                    Assert.False(oMain.rangeVoltage.Enabled)
                    oMain.Close()
                End Sub)

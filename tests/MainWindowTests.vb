@@ -82,6 +82,33 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ConfigStartsFromTheResourceAndKeepsEditsWhenActivatedAgain()
+        Ui.Run(Sub()
+                   Dim oMain As MainForm1 = StartMain()
+                   oMain.btnConnCfg.PerformClick()
+                   ' The user switches to another window and back before OK.
+                   OnDialog(Of FrmGPIBCfg)(Sub(oCfg)
+                                               oCfg.numUsbCommNo.Value = 3
+                                               Activated(oCfg)
+                                               oCfg.btnOK.PerformClick()
+                                           End Sub)
+                   oMain.oConn.btnConfig.PerformClick()
+                   Assert.Equal("ASRL3::INSTR", oMain.oConn.sResourceString)
+                   OnDialog(Of FrmGPIBCfg)(Sub(oCfg)
+                                               oCfg.rangeBPIBAddr.Value = 5
+                                               oCfg.btnOK.PerformClick()
+                                           End Sub)
+                   oMain.oConn.btnConfig.PerformClick()
+                   ' Shown again, the dialog holds that address: OK alone keeps it.
+                   OnDialog(Of FrmGPIBCfg)(Sub(oCfg) oCfg.btnOK.PerformClick())
+                   oMain.oConn.btnConfig.PerformClick()
+                   Assert.Equal("GPIB::5::INSTR", oMain.oConn.sResourceString)
+                   oMain.oConn.btnOK.PerformClick()
+                   oMain.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SetpointsReachThePsuAndReadingsFollowIt()
         Dim oSim As Simulator = StartPsu()
         Ui.Run(Sub()

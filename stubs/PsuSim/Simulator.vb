@@ -28,6 +28,8 @@ Public Class Simulator
     ' Questionable status register: bit 0 OVP, bit 1 OCP.
     Private iQues As Integer
     Private oListener As TcpListener
+    ''' <summary>When set, every line received is added, in order: what the program sent.</summary>
+    Public Received As List(Of String)
 
     Public Sub New(Optional ByVal loadOhm As Double = 10)
         dLoadOhm = loadOhm
@@ -74,6 +76,7 @@ Public Class Simulator
         End If
         sHeader = sHeader.ToUpperInvariant()
         SyncLock oLock
+            If Received IsNot Nothing Then Received.Add(sLine)
             Dim sReply As String = Nothing
             If sHeader.EndsWith("?") Then
                 sReply = Query(sHeader.TrimEnd("?"c), sArg.ToUpperInvariant())
