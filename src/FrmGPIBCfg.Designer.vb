@@ -23,9 +23,9 @@ Partial Class FrmGPIBCfg
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmGPIBCfg))
-        Me.rangeBPIBAddr = New NationalInstruments.UI.WindowsForms.NumericEdit
+        Me.rangeGPIBAddr = New NationalInstruments.UI.WindowsForms.NumericEdit
         Me.Label11 = New System.Windows.Forms.Label
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
         Me.btnOK = New System.Windows.Forms.Button
         Me.rdoGPIB = New System.Windows.Forms.RadioButton
         Me.rdoUSB = New System.Windows.Forms.RadioButton
@@ -48,7 +48,7 @@ Partial Class FrmGPIBCfg
         Me.cboStopbits = New System.Windows.Forms.ComboBox
         Me.cboDatabits = New System.Windows.Forms.ComboBox
         Me.rdoRs232 = New System.Windows.Forms.RadioButton
-        CType(Me.rangeBPIBAddr, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.rangeGPIBAddr, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numUsbCommNo, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numIP1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numIP2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -56,16 +56,16 @@ Partial Class FrmGPIBCfg
         CType(Me.numIP4, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'rangeBPIBAddr
+        'rangeGPIBAddr
         '
-        Me.rangeBPIBAddr.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.rangeBPIBAddr.FormatMode = NationalInstruments.UI.NumericFormatMode.CreateSimpleDoubleMode(0)
-        Me.rangeBPIBAddr.Location = New System.Drawing.Point(169, 17)
-        Me.rangeBPIBAddr.Name = "rangeBPIBAddr"
-        Me.rangeBPIBAddr.OutOfRangeMode = NationalInstruments.UI.NumericOutOfRangeMode.CoerceToRange
-        Me.rangeBPIBAddr.Range = New NationalInstruments.UI.Range(0, 15)
-        Me.rangeBPIBAddr.Size = New System.Drawing.Size(72, 25)
-        Me.rangeBPIBAddr.TabIndex = 1
+        Me.rangeGPIBAddr.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.rangeGPIBAddr.FormatMode = NationalInstruments.UI.NumericFormatMode.CreateSimpleDoubleMode(0)
+        Me.rangeGPIBAddr.Location = New System.Drawing.Point(169, 17)
+        Me.rangeGPIBAddr.Name = "rangeGPIBAddr"
+        Me.rangeGPIBAddr.OutOfRangeMode = NationalInstruments.UI.NumericOutOfRangeMode.CoerceToRange
+        Me.rangeGPIBAddr.Range = New NationalInstruments.UI.Range(0, 15)
+        Me.rangeGPIBAddr.Size = New System.Drawing.Size(72, 25)
+        Me.rangeGPIBAddr.TabIndex = 1
         '
         'Label11
         '
@@ -76,16 +76,16 @@ Partial Class FrmGPIBCfg
         Me.Label11.TabIndex = 27
         Me.Label11.Text = "Address"
         '
-        'Button2
+        'btnCancel
         '
-        Me.Button2.FlatAppearance.BorderSize = 2
-        Me.Button2.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.Button2.Location = New System.Drawing.Point(352, 153)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(112, 40)
-        Me.Button2.TabIndex = 10
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnCancel.FlatAppearance.BorderSize = 2
+        Me.btnCancel.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.btnCancel.Location = New System.Drawing.Point(352, 153)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(112, 40)
+        Me.btnCancel.TabIndex = 10
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
         '
         'btnOK
         '
@@ -352,14 +352,14 @@ Partial Class FrmGPIBCfg
         Me.Controls.Add(Me.rdoIP)
         Me.Controls.Add(Me.rdoUSB)
         Me.Controls.Add(Me.rdoGPIB)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.Label11)
-        Me.Controls.Add(Me.rangeBPIBAddr)
+        Me.Controls.Add(Me.rangeGPIBAddr)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "FrmGPIBCfg"
         Me.Text = "Config"
-        CType(Me.rangeBPIBAddr, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.rangeGPIBAddr, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numUsbCommNo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numIP1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numIP2, System.ComponentModel.ISupportInitialize).EndInit()
@@ -368,9 +368,9 @@ Partial Class FrmGPIBCfg
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents rangeBPIBAddr As NationalInstruments.UI.WindowsForms.NumericEdit
+    Friend WithEvents rangeGPIBAddr As NationalInstruments.UI.WindowsForms.NumericEdit
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents rdoGPIB As System.Windows.Forms.RadioButton
     Friend WithEvents rdoUSB As System.Windows.Forms.RadioButton

@@ -32,7 +32,7 @@ Public Class FrmGPIBCfg
                         numIP4.Value = aaary(3)
                         rdoIP.Checked = True
                     Else
-                        rangeBPIBAddr.Value = Val(aary(1))
+                        rangeGPIBAddr.Value = Val(aary(1))
                         rdoGPIB.Checked = True
                     End If
                 End If
@@ -79,7 +79,7 @@ Public Class FrmGPIBCfg
 
         Else
             ' The address is coerced to 0..15, so address 5 gives "GPIB::5::INSTR".
-            Me.sResourceString = (Replace("GPIB::XX::INSTR", "XX", rangeBPIBAddr.Value.ToString))
+            Me.sResourceString = (Replace("GPIB::XX::INSTR", "XX", rangeGPIBAddr.Value.ToString))
         End If
         ' Hide rather than Close, so the caller can still read sResourceString and sComSetting
         ' afterwards.
@@ -91,7 +91,7 @@ Public Class FrmGPIBCfg
     ''' <summary>
     ''' Cancel also only hides and leaves sResourceString as it was.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
@@ -120,7 +120,7 @@ Public Class FrmGPIBCfg
         rdoUSB.Checked = True
     End Sub
 
-    Private Sub rangeBPIBAddr_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeBPIBAddr.AfterChangeValue
+    Private Sub rangeGPIBAddr_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeGPIBAddr.AfterChangeValue
         rdoGPIB.Checked = True
     End Sub
 

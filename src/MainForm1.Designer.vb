@@ -38,20 +38,20 @@ Partial Class MainForm1
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.Led5 = New NationalInstruments.UI.WindowsForms.Led()
-        Me.Led3 = New NationalInstruments.UI.WindowsForms.Led()
-        Me.Led4 = New NationalInstruments.UI.WindowsForms.Led()
-        Me.Led2 = New NationalInstruments.UI.WindowsForms.Led()
-        Me.Led1 = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledISR = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledDLY = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledCC = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledCV = New NationalInstruments.UI.WindowsForms.Led()
+        Me.ledVSR = New NationalInstruments.UI.WindowsForms.Led()
         Me.rangeVoltage = New NationalInstruments.UI.WindowsForms.NumericEdit()
-        Me.rangeMinimumLabel = New System.Windows.Forms.Label()
+        Me.rangeLabelVoltage = New System.Windows.Forms.Label()
         Me.rangeCurrent = New NationalInstruments.UI.WindowsForms.NumericEdit()
-        Me.rangeLableCurrent = New System.Windows.Forms.Label()
+        Me.rangeLabelCurrent = New System.Windows.Forms.Label()
         Me.rangeOVP = New NationalInstruments.UI.WindowsForms.NumericEdit()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.rangeOCP = New NationalInstruments.UI.WindowsForms.NumericEdit()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.rangeResister = New NationalInstruments.UI.WindowsForms.NumericEdit()
+        Me.rangeResistance = New NationalInstruments.UI.WindowsForms.NumericEdit()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.btnPwrOnCfg = New System.Windows.Forms.Button()
         Me.swBleeder = New NationalInstruments.UI.WindowsForms.Switch()
@@ -63,7 +63,7 @@ Partial Class MainForm1
         Me.btnIVCfg = New System.Windows.Forms.Button()
         Me.btnSysInfo = New System.Windows.Forms.Button()
         Me.btnConnCfg = New System.Windows.Forms.Button()
-        Me.btnOuputDelayCfg = New System.Windows.Forms.Button()
+        Me.btnOutputDelayCfg = New System.Windows.Forms.Button()
         Me.TimerQuery = New System.Windows.Forms.Timer(Me.components)
         Me.swOutput = New NationalInstruments.UI.WindowsForms.Switch()
         Me.btnAbout = New System.Windows.Forms.Button()
@@ -75,16 +75,16 @@ Partial Class MainForm1
         Me.chkQuery = New System.Windows.Forms.CheckBox()
         Me.GroupBox1.SuspendLayout()
         CType(Me.rangeOnDelay, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Led5, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Led3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Led4, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Led2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Led1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledISR, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledDLY, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledCC, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledCV, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ledVSR, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.rangeVoltage, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.rangeCurrent, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.rangeOVP, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.rangeOCP, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.rangeResister, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.rangeResistance, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.swBleeder, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.swBuzzer, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.swOutput, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -238,47 +238,47 @@ Partial Class MainForm1
         Me.Label8.TabIndex = 18
         Me.Label8.Text = "VSR"
         '
-        'Led5
+        'ledISR
         '
-        Me.Led5.LedStyle = NationalInstruments.UI.LedStyle.Square3D
-        Me.Led5.Location = New System.Drawing.Point(61, 106)
-        Me.Led5.Name = "Led5"
-        Me.Led5.Size = New System.Drawing.Size(45, 25)
-        Me.Led5.TabIndex = 4
+        Me.ledISR.LedStyle = NationalInstruments.UI.LedStyle.Square3D
+        Me.ledISR.Location = New System.Drawing.Point(61, 106)
+        Me.ledISR.Name = "ledISR"
+        Me.ledISR.Size = New System.Drawing.Size(45, 25)
+        Me.ledISR.TabIndex = 4
         '
-        'Led3
+        'ledDLY
         '
-        Me.Led3.LedStyle = NationalInstruments.UI.LedStyle.Square3D
-        Me.Led3.Location = New System.Drawing.Point(61, 60)
-        Me.Led3.Name = "Led3"
-        Me.Led3.Size = New System.Drawing.Size(45, 25)
-        Me.Led3.TabIndex = 3
+        Me.ledDLY.LedStyle = NationalInstruments.UI.LedStyle.Square3D
+        Me.ledDLY.Location = New System.Drawing.Point(61, 60)
+        Me.ledDLY.Name = "ledDLY"
+        Me.ledDLY.Size = New System.Drawing.Size(45, 25)
+        Me.ledDLY.TabIndex = 3
         '
-        'Led4
+        'ledCC
         '
-        Me.Led4.LedStyle = NationalInstruments.UI.LedStyle.Square3D
-        Me.Led4.Location = New System.Drawing.Point(61, 81)
-        Me.Led4.Name = "Led4"
-        Me.Led4.OffColor = System.Drawing.Color.DarkRed
-        Me.Led4.OnColor = System.Drawing.Color.Red
-        Me.Led4.Size = New System.Drawing.Size(45, 25)
-        Me.Led4.TabIndex = 2
+        Me.ledCC.LedStyle = NationalInstruments.UI.LedStyle.Square3D
+        Me.ledCC.Location = New System.Drawing.Point(61, 81)
+        Me.ledCC.Name = "ledCC"
+        Me.ledCC.OffColor = System.Drawing.Color.DarkRed
+        Me.ledCC.OnColor = System.Drawing.Color.Red
+        Me.ledCC.Size = New System.Drawing.Size(45, 25)
+        Me.ledCC.TabIndex = 2
         '
-        'Led2
+        'ledCV
         '
-        Me.Led2.LedStyle = NationalInstruments.UI.LedStyle.Square3D
-        Me.Led2.Location = New System.Drawing.Point(61, 39)
-        Me.Led2.Name = "Led2"
-        Me.Led2.Size = New System.Drawing.Size(45, 25)
-        Me.Led2.TabIndex = 1
+        Me.ledCV.LedStyle = NationalInstruments.UI.LedStyle.Square3D
+        Me.ledCV.Location = New System.Drawing.Point(61, 39)
+        Me.ledCV.Name = "ledCV"
+        Me.ledCV.Size = New System.Drawing.Size(45, 25)
+        Me.ledCV.TabIndex = 1
         '
-        'Led1
+        'ledVSR
         '
-        Me.Led1.LedStyle = NationalInstruments.UI.LedStyle.Square3D
-        Me.Led1.Location = New System.Drawing.Point(61, 19)
-        Me.Led1.Name = "Led1"
-        Me.Led1.Size = New System.Drawing.Size(45, 25)
-        Me.Led1.TabIndex = 0
+        Me.ledVSR.LedStyle = NationalInstruments.UI.LedStyle.Square3D
+        Me.ledVSR.Location = New System.Drawing.Point(61, 19)
+        Me.ledVSR.Name = "ledVSR"
+        Me.ledVSR.Size = New System.Drawing.Size(45, 25)
+        Me.ledVSR.TabIndex = 0
         '
         'rangeVoltage
         '
@@ -290,15 +290,15 @@ Partial Class MainForm1
         Me.rangeVoltage.TabIndex = 2
         Me.rangeVoltage.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'rangeMinimumLabel
+        'rangeLabelVoltage
         '
-        Me.rangeMinimumLabel.AutoSize = True
-        Me.rangeMinimumLabel.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.rangeMinimumLabel.Location = New System.Drawing.Point(5, 154)
-        Me.rangeMinimumLabel.Name = "rangeMinimumLabel"
-        Me.rangeMinimumLabel.Size = New System.Drawing.Size(51, 15)
-        Me.rangeMinimumLabel.TabIndex = 1
-        Me.rangeMinimumLabel.Text = "Voltage"
+        Me.rangeLabelVoltage.AutoSize = True
+        Me.rangeLabelVoltage.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.rangeLabelVoltage.Location = New System.Drawing.Point(5, 154)
+        Me.rangeLabelVoltage.Name = "rangeLabelVoltage"
+        Me.rangeLabelVoltage.Size = New System.Drawing.Size(51, 15)
+        Me.rangeLabelVoltage.TabIndex = 1
+        Me.rangeLabelVoltage.Text = "Voltage"
         '
         'rangeCurrent
         '
@@ -310,15 +310,15 @@ Partial Class MainForm1
         Me.rangeCurrent.TabIndex = 4
         Me.rangeCurrent.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'rangeLableCurrent
+        'rangeLabelCurrent
         '
-        Me.rangeLableCurrent.AutoSize = True
-        Me.rangeLableCurrent.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.rangeLableCurrent.Location = New System.Drawing.Point(148, 154)
-        Me.rangeLableCurrent.Name = "rangeLableCurrent"
-        Me.rangeLableCurrent.Size = New System.Drawing.Size(50, 15)
-        Me.rangeLableCurrent.TabIndex = 3
-        Me.rangeLableCurrent.Text = "Current"
+        Me.rangeLabelCurrent.AutoSize = True
+        Me.rangeLabelCurrent.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.rangeLabelCurrent.Location = New System.Drawing.Point(148, 154)
+        Me.rangeLabelCurrent.Name = "rangeLabelCurrent"
+        Me.rangeLabelCurrent.Size = New System.Drawing.Size(50, 15)
+        Me.rangeLabelCurrent.TabIndex = 3
+        Me.rangeLabelCurrent.Text = "Current"
         '
         'rangeOVP
         '
@@ -358,15 +358,15 @@ Partial Class MainForm1
         Me.Label3.TabIndex = 7
         Me.Label3.Text = "OCP"
         '
-        'rangeResister
+        'rangeResistance
         '
-        Me.rangeResister.Font = New System.Drawing.Font("新細明體", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.rangeResister.Location = New System.Drawing.Point(521, 173)
-        Me.rangeResister.Name = "rangeResister"
-        Me.rangeResister.OutOfRangeMode = NationalInstruments.UI.NumericOutOfRangeMode.CoerceToRange
-        Me.rangeResister.Size = New System.Drawing.Size(100, 27)
-        Me.rangeResister.TabIndex = 10
-        Me.rangeResister.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.rangeResistance.Font = New System.Drawing.Font("新細明體", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.rangeResistance.Location = New System.Drawing.Point(521, 173)
+        Me.rangeResistance.Name = "rangeResistance"
+        Me.rangeResistance.OutOfRangeMode = NationalInstruments.UI.NumericOutOfRangeMode.CoerceToRange
+        Me.rangeResistance.Size = New System.Drawing.Size(100, 27)
+        Me.rangeResistance.TabIndex = 10
+        Me.rangeResistance.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Label4
         '
@@ -481,16 +481,16 @@ Partial Class MainForm1
         Me.btnConnCfg.Text = "Connect Config"
         Me.btnConnCfg.UseVisualStyleBackColor = True
         '
-        'btnOuputDelayCfg
+        'btnOutputDelayCfg
         '
-        Me.btnOuputDelayCfg.FlatAppearance.BorderSize = 2
-        Me.btnOuputDelayCfg.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.btnOuputDelayCfg.Location = New System.Drawing.Point(179, 84)
-        Me.btnOuputDelayCfg.Name = "btnOuputDelayCfg"
-        Me.btnOuputDelayCfg.Size = New System.Drawing.Size(80, 48)
-        Me.btnOuputDelayCfg.TabIndex = 22
-        Me.btnOuputDelayCfg.Text = "Output Delay Config"
-        Me.btnOuputDelayCfg.UseVisualStyleBackColor = True
+        Me.btnOutputDelayCfg.FlatAppearance.BorderSize = 2
+        Me.btnOutputDelayCfg.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.btnOutputDelayCfg.Location = New System.Drawing.Point(179, 84)
+        Me.btnOutputDelayCfg.Name = "btnOutputDelayCfg"
+        Me.btnOutputDelayCfg.Size = New System.Drawing.Size(80, 48)
+        Me.btnOutputDelayCfg.TabIndex = 22
+        Me.btnOutputDelayCfg.Text = "Output Delay Config"
+        Me.btnOutputDelayCfg.UseVisualStyleBackColor = True
         '
         'TimerQuery
         '
@@ -545,11 +545,11 @@ Partial Class MainForm1
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.Label8)
-        Me.GroupBox2.Controls.Add(Me.Led1)
-        Me.GroupBox2.Controls.Add(Me.Led2)
-        Me.GroupBox2.Controls.Add(Me.Led4)
-        Me.GroupBox2.Controls.Add(Me.Led3)
-        Me.GroupBox2.Controls.Add(Me.Led5)
+        Me.GroupBox2.Controls.Add(Me.ledVSR)
+        Me.GroupBox2.Controls.Add(Me.ledCV)
+        Me.GroupBox2.Controls.Add(Me.ledCC)
+        Me.GroupBox2.Controls.Add(Me.ledDLY)
+        Me.GroupBox2.Controls.Add(Me.ledISR)
         Me.GroupBox2.Controls.Add(Me.Label9)
         Me.GroupBox2.Controls.Add(Me.Label12)
         Me.GroupBox2.Controls.Add(Me.Label10)
@@ -569,7 +569,7 @@ Partial Class MainForm1
         Me.GroupBox3.Controls.Add(Me.btnDataLog)
         Me.GroupBox3.Controls.Add(Me.btnScriptEditor)
         Me.GroupBox3.Controls.Add(Me.btnAbout)
-        Me.GroupBox3.Controls.Add(Me.btnOuputDelayCfg)
+        Me.GroupBox3.Controls.Add(Me.btnOutputDelayCfg)
         Me.GroupBox3.Controls.Add(Me.btnConnCfg)
         Me.GroupBox3.Controls.Add(Me.btnSysInfo)
         Me.GroupBox3.Controls.Add(Me.btnIVCfg)
@@ -618,16 +618,16 @@ Partial Class MainForm1
         Me.Controls.Add(Me.swBuzzer)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.swBleeder)
-        Me.Controls.Add(Me.rangeResister)
+        Me.Controls.Add(Me.rangeResistance)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.rangeOCP)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.rangeOVP)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.rangeCurrent)
-        Me.Controls.Add(Me.rangeLableCurrent)
+        Me.Controls.Add(Me.rangeLabelCurrent)
         Me.Controls.Add(Me.rangeVoltage)
-        Me.Controls.Add(Me.rangeMinimumLabel)
+        Me.Controls.Add(Me.rangeLabelVoltage)
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -637,16 +637,16 @@ Partial Class MainForm1
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.rangeOnDelay, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Led5, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Led3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Led4, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Led2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Led1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledISR, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledDLY, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledCC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledCV, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ledVSR, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.rangeVoltage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.rangeCurrent, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.rangeOVP, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.rangeOCP, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.rangeResister, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.rangeResistance, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.swBleeder, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.swBuzzer, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.swOutput, System.ComponentModel.ISupportInitialize).EndInit()
@@ -658,16 +658,16 @@ Partial Class MainForm1
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents Led1 As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledVSR As NationalInstruments.UI.WindowsForms.Led
     Friend WithEvents rangeVoltage As NationalInstruments.UI.WindowsForms.NumericEdit
-    Friend WithEvents rangeMinimumLabel As System.Windows.Forms.Label
+    Friend WithEvents rangeLabelVoltage As System.Windows.Forms.Label
     Friend WithEvents rangeCurrent As NationalInstruments.UI.WindowsForms.NumericEdit
-    Friend WithEvents rangeLableCurrent As System.Windows.Forms.Label
+    Friend WithEvents rangeLabelCurrent As System.Windows.Forms.Label
     Friend WithEvents rangeOVP As NationalInstruments.UI.WindowsForms.NumericEdit
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents rangeOCP As NationalInstruments.UI.WindowsForms.NumericEdit
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents rangeResister As NationalInstruments.UI.WindowsForms.NumericEdit
+    Friend WithEvents rangeResistance As NationalInstruments.UI.WindowsForms.NumericEdit
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnPwrOnCfg As System.Windows.Forms.Button
     Friend WithEvents swBleeder As NationalInstruments.UI.WindowsForms.Switch
@@ -686,15 +686,15 @@ Partial Class MainForm1
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Led5 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led3 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led4 As NationalInstruments.UI.WindowsForms.Led
-    Friend WithEvents Led2 As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledISR As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledDLY As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledCC As NationalInstruments.UI.WindowsForms.Led
+    Friend WithEvents ledCV As NationalInstruments.UI.WindowsForms.Led
     Friend WithEvents btnLANCfg As System.Windows.Forms.Button
     Friend WithEvents btnIVCfg As System.Windows.Forms.Button
     Friend WithEvents btnSysInfo As System.Windows.Forms.Button
     Friend WithEvents btnConnCfg As System.Windows.Forms.Button
-    Friend WithEvents btnOuputDelayCfg As System.Windows.Forms.Button
+    Friend WithEvents btnOutputDelayCfg As System.Windows.Forms.Button
     Friend WithEvents TimerQuery As System.Windows.Forms.Timer
     Friend WithEvents txtSendBuffer As System.Windows.Forms.TextBox
     Friend WithEvents swOutput As NationalInstruments.UI.WindowsForms.Switch

@@ -43,7 +43,7 @@ Public Class MainForm1
         setupRange = New NationalInstruments.UI.Range(Val(oConn.getCmd("CURR:PROT? MIN")), Val(oConn.getCmd("CURR:PROT? MAX")))
         rangeOCP.Range = setupRange
         setupRange = New NationalInstruments.UI.Range(Val(oConn.getCmd("RES? MIN")), Val(oConn.getCmd("RES? MAX")))
-        rangeResister.Range = setupRange
+        rangeResistance.Range = setupRange
         frmIVCfg.oConn = oConn
         frmIVCfg.InitForm()
     End Sub
@@ -127,12 +127,12 @@ Public Class MainForm1
         End If
         btnIVCfg.Enabled = bConnected And bDataLogVisible
         btnSysInfo.Enabled = bConnected And bDataLogVisible
-        btnOuputDelayCfg.Enabled = bConnected And bDataLogVisible
+        btnOutputDelayCfg.Enabled = bConnected And bDataLogVisible
         rangeVoltage.Enabled = bConnected And bDataLogVisible And bModeEnable
         rangeCurrent.Enabled = bConnected And bDataLogVisible And bModeEnable
         rangeOVP.Enabled = bConnected And bDataLogVisible And bModeEnable
         rangeOCP.Enabled = bConnected And bDataLogVisible And bModeEnable
-        rangeResister.Enabled = bConnected And bDataLogVisible And bModeEnable
+        rangeResistance.Enabled = bConnected And bDataLogVisible And bModeEnable
         swOutput.Enabled = bConnected And bDataLogVisible
         swBleeder.Enabled = bConnected And bDataLogVisible
         swBuzzer.Enabled = bConnected And bDataLogVisible
@@ -203,10 +203,10 @@ Public Class MainForm1
         sTemp = oConn.getCmd("RES? MAX")
         tmpsetupRange = New NationalInstruments.UI.Range(Val(oConn.getCmd("RES? MIN")), Val(sTemp))
         iResDigi = GetPrecision(sTemp, 2)
-        rangeResister.Range = tmpsetupRange
-        rangeResister.FormatMode = NationalInstruments.UI.NumericFormatMode.CreateSimpleDoubleMode(iResDigi + 1)
-        rangeResister.CoercionInterval = 1 / Math.Pow(10, iResDigi + 1)
-        rangeResister.Value = oConn.getCmd("RES?")
+        rangeResistance.Range = tmpsetupRange
+        rangeResistance.FormatMode = NationalInstruments.UI.NumericFormatMode.CreateSimpleDoubleMode(iResDigi + 1)
+        rangeResistance.CoercionInterval = 1 / Math.Pow(10, iResDigi + 1)
+        rangeResistance.Value = oConn.getCmd("RES?")
 
         swOutput.Value = IIf(oConn.getCmd(cmdQryOutp) = "1", True, False)
         swBleeder.Value = IIf(oConn.getCmd(cmdQryConfBleederStat) = "1", True, False)
@@ -230,30 +230,30 @@ Public Class MainForm1
         ' Values outside 0 to 3 leave the label text unchanged.
         Select Case iCtrlVolt
             Case 0
-                rangeMinimumLabel.Text = "Voltage"
+                rangeLabelVoltage.Text = "Voltage"
             Case 1
-                rangeMinimumLabel.Text = "Voltage(Ext-V)"
+                rangeLabelVoltage.Text = "Voltage(Ext-V)"
             Case 2
-                rangeMinimumLabel.Text = "Voltage(Ext-R-rising)"
+                rangeLabelVoltage.Text = "Voltage(Ext-R-rising)"
             Case 3
-                rangeMinimumLabel.Text = "Voltage(Ext-R-falling)"
+                rangeLabelVoltage.Text = "Voltage(Ext-R-falling)"
         End Select
         iCtrlCurr = oConn.getCmd(cmdQryConfCurrCtrl)
         Select Case iCtrlCurr
             Case 0
-                rangeLableCurrent.Text = "Current"
+                rangeLabelCurrent.Text = "Current"
             Case 1
-                rangeLableCurrent.Text = "Current(Ext-V)"
+                rangeLabelCurrent.Text = "Current(Ext-V)"
             Case 2
-                rangeLableCurrent.Text = "Current(Ext-R-rising)"
+                rangeLabelCurrent.Text = "Current(Ext-R-rising)"
             Case 3
-                rangeLableCurrent.Text = "Current(Ext-R-falling)"
+                rangeLabelCurrent.Text = "Current(Ext-R-falling)"
         End Select
         rangeVoltage.Enabled = bModeEnable
         rangeCurrent.Enabled = bModeEnable
         rangeOVP.Enabled = bModeEnable
         rangeOCP.Enabled = bModeEnable
-        rangeResister.Enabled = bModeEnable
+        rangeResistance.Enabled = bModeEnable
 
     End Sub
     ''' <summary>
@@ -338,19 +338,19 @@ Public Class MainForm1
                         txtDispCurr.Text = ShowMeasure(oConn.getCmd("MEAS:CURR?"), 2)
                         iCount = iCount + 1
                     Case 3
-                        Led2.Value = False
-                        Led4.Value = False
+                        ledCV.Value = False
+                        ledCC.Value = False
                         sTemp = oConn.getCmd("STAT:OPER:COND?")
                         ' These are exact text matches. 1280 is 256 + 1024, so both lamps light. A
                         ' reply with any other bit combination leaves both lamps off.
                         Select Case sTemp
                             Case "256"
-                                Led2.Value = True
+                                ledCV.Value = True
                             Case "1024"
-                                Led4.Value = True
+                                ledCC.Value = True
                             Case "1280"
-                                Led2.Value = True
-                                Led4.Value = True
+                                ledCV.Value = True
+                                ledCC.Value = True
                         End Select
                         iCount = iCount + 1
                     Case 4
@@ -364,24 +364,24 @@ Public Class MainForm1
                         rangeCurrent.Value = oConn.getCmd("CURR?")
                         iCount = iCount + 1
                     Case 7
-                        ' Led3 is lit when either the on delay or the off delay is non-zero.
+                        ' ledDLY is lit when either the on delay or the off delay is non-zero.
                         If Val(oConn.getCmd(cmdQryDelOn)) <> 0 Or Val(oConn.getCmd(cmdQryDelOff)) <> 0 Then
-                            Led3.Value = True
+                            ledDLY.Value = True
                         Else
-                            Led3.Value = False
+                            ledDLY.Value = False
                         End If
                         sTemp = oConn.getCmd(cmdQryOutpMode)
-                        ' Led1 shows output mode 2 and Led5 shows output mode 3. Any other mode
+                        ' ledVSR shows output mode 2 and ledISR shows output mode 3. Any other mode
                         ' leaves both off.
                         If Val(sTemp) = "2" Then
-                            Led1.Value = True
+                            ledVSR.Value = True
                         Else
-                            Led1.Value = False
+                            ledVSR.Value = False
                         End If
                         If Val(sTemp) = "3" Then
-                            Led5.Value = True
+                            ledISR.Value = True
                         Else
-                            Led5.Value = False
+                            ledISR.Value = False
                         End If
                         iCount = iCount + 1
                 End Select
@@ -452,7 +452,7 @@ Public Class MainForm1
         TimerQuery.Enabled = bTimerEnb
     End Sub
 
-    Private Sub btnOuputDelayCfg_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOuputDelayCfg.Click
+    Private Sub btnOutputDelayCfg_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOutputDelayCfg.Click
         Dim bTimerEnb As Boolean = False
         If TimerQuery.Enabled Then
             bTimerEnb = True
@@ -569,12 +569,12 @@ Public Class MainForm1
         txtSendBuffer.Text = cmdSetCurrProt + rangeOCP.Value.ToString
     End Sub
 
-    Private Sub rangeResister_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeResister.AfterChangeValue
+    Private Sub rangeResistance_AfterChangeValue(ByVal sender As Object, ByVal e As NationalInstruments.UI.AfterChangeNumericValueEventArgs) Handles rangeResistance.AfterChangeValue
         If txtSendBuffer.Text <> String.Empty Then
             Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
         End If
-        txtSendBuffer.Text = cmdSetRes + rangeResister.Value.ToString
+        txtSendBuffer.Text = cmdSetRes + rangeResistance.Value.ToString
     End Sub
 
     Public Sub menuAbount()
@@ -616,13 +616,13 @@ Public Class MainForm1
         btnLANCfg.Enabled = bFlag And bConnected
         btnIVCfg.Enabled = bFlag And bConnected
         btnSysInfo.Enabled = bFlag And bConnected
-        btnOuputDelayCfg.Enabled = bFlag And bConnected
+        btnOutputDelayCfg.Enabled = bFlag And bConnected
         btnScriptEditor.Enabled = bFlag And bConnected
         rangeVoltage.Enabled = bFlag And bConnected And bModeEnable
         rangeCurrent.Enabled = bFlag And bConnected And bModeEnable
         rangeOVP.Enabled = bFlag And bConnected And bModeEnable
         rangeOCP.Enabled = bFlag And bConnected And bModeEnable
-        rangeResister.Enabled = bFlag And bConnected And bModeEnable
+        rangeResistance.Enabled = bFlag And bConnected And bModeEnable
         swBleeder.Enabled = bFlag And bConnected
         swBuzzer.Enabled = bFlag And bConnected
         swOutput.Enabled = bFlag And bConnected

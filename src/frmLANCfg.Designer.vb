@@ -65,7 +65,7 @@ Partial Class frmLANCfg
         Me.rdoSocketEnable = New System.Windows.Forms.RadioButton()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnOK = New System.Windows.Forms.Button()
         Me.btnRefresh = New System.Windows.Forms.Button()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -517,16 +517,16 @@ Partial Class frmLANCfg
         Me.Label13.TabIndex = 27
         Me.Label13.Text = "LAN Config"
         '
-        'Button1
+        'btnOK
         '
-        Me.Button1.FlatAppearance.BorderSize = 2
-        Me.Button1.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.Button1.Location = New System.Drawing.Point(195, 336)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(140, 40)
-        Me.Button1.TabIndex = 30
-        Me.Button1.Text = "OK"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnOK.FlatAppearance.BorderSize = 2
+        Me.btnOK.Font = New System.Drawing.Font("新細明體", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.btnOK.Location = New System.Drawing.Point(195, 336)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(140, 40)
+        Me.btnOK.TabIndex = 30
+        Me.btnOK.Text = "OK"
+        Me.btnOK.UseVisualStyleBackColor = True
         '
         'btnRefresh
         '
@@ -546,7 +546,7 @@ Partial Class frmLANCfg
         Me.ClientSize = New System.Drawing.Size(359, 377)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnRefresh)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.TabControl1)
         Me.MaximizeBox = False
@@ -601,7 +601,7 @@ Partial Class frmLANCfg
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
     Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnRefresh As System.Windows.Forms.Button
     Friend WithEvents txtPassword As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label

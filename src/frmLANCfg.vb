@@ -190,12 +190,12 @@ Public Class frmLANCfg
     End Sub
 
     ''' <summary>
-    ''' For clicking Button1.  Then closing form and backing to MainForm of PSUAPP
+    ''' For clicking OK.  Then closing form and backing to MainForm of PSUAPP
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Hiding keeps this instance and its connection. Load runs only on the first Show, so a
         ' later Show does not re-read the instrument unless Refresh is pressed.
         ' Under Mono only DialogResult (or Close) ends ShowDialog with the other windows enabled.

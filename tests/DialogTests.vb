@@ -15,12 +15,12 @@ Public Class DialogTests
                                                       oDlg.rangeOffDelay.Value = 2.25
                                                       oDlg.btnOK.PerformClick()
                                                   End Sub)
-                   oMain.btnOuputDelayCfg.PerformClick()
+                   oMain.btnOutputDelayCfg.PerformClick()
                    Assert.Equal(1.5, dShown)
                    AssertPsu(oSim, "OUTP:DEL:OFF?", "+2.25")
                    ' Back from the dialog the main window polls again: a delay lights DLY.
                    Assert.True(oMain.Enabled)
-                   Assert.True(WaitFor(Function() oMain.Led3.Value))
+                   Assert.True(WaitFor(Function() oMain.ledDLY.Value))
                    oMain.Close()
                End Sub)
         oSim.Stop()
@@ -49,7 +49,7 @@ Public Class DialogTests
                    ' Reading the PSU's limits into the editors sends none of their edges back.
                    AssertPsu(oSim, "CURR:SLEW:FALL?", "+9.999")
                    ' Mode 2 lights VSR.
-                   Assert.True(WaitFor(Function() oMain.Led1.Value))
+                   Assert.True(WaitFor(Function() oMain.ledVSR.Value))
                    oMain.Close()
                End Sub)
         oSim.Stop()
@@ -77,7 +77,7 @@ Public Class DialogTests
                                               oDlg.rdoLanDisable.Checked = True
                                               AssertPsu(oSim, "SYST:COMM:ENAB? LAN", "0")
                                               aSent = oSim.Received.ToArray()
-                                              oDlg.Button1.PerformClick()
+                                              oDlg.btnOK.PerformClick()
                                           End Sub)
                    oMain.btnLANCfg.PerformClick()
                    Assert.Equal("127.0.0.1", sRead)
@@ -117,7 +117,7 @@ Public Class DialogTests
                    oMain.oConn.btnOK.PerformClick()
                    Activated(oMain)
                    Connect(oMain)
-                   Assert.Equal("Voltage(Ext-V)", oMain.rangeMinimumLabel.Text)
+                   Assert.Equal("Voltage(Ext-V)", oMain.rangeLabelVoltage.Text)
                    Assert.False(oMain.rangeVoltage.Enabled)
                    ' Back from another window they stay locked.
                    Activated(oMain)

@@ -29,8 +29,8 @@ Public Class MainWindowTests
                    Assert.Equal(30.0, oMain.rangeVoltage.Range.Maximum)
                    Assert.Equal(33.0, oMain.rangeOVP.Value)
                    Assert.Equal(5.5, oMain.rangeOCP.Value)
-                   Assert.Equal("Voltage", oMain.rangeMinimumLabel.Text)
-                   Assert.Equal("Current", oMain.rangeLableCurrent.Text)
+                   Assert.Equal("Voltage", oMain.rangeLabelVoltage.Text)
+                   Assert.Equal("Current", oMain.rangeLabelCurrent.Text)
                    Assert.True(oMain.rangeVoltage.Enabled)
                    Assert.True(oMain.btnLANCfg.Enabled)
                    Assert.True(oMain.swBleeder.Value)
@@ -95,7 +95,7 @@ Public Class MainWindowTests
                    oMain.oConn.btnConfig.PerformClick()
                    Assert.Equal("ASRL3::INSTR", oMain.oConn.sResourceString)
                    OnDialog(Of FrmGPIBCfg)(Sub(oCfg)
-                                               oCfg.rangeBPIBAddr.Value = 5
+                                               oCfg.rangeGPIBAddr.Value = 5
                                                oCfg.btnOK.PerformClick()
                                            End Sub)
                    oMain.oConn.btnConfig.PerformClick()
@@ -120,7 +120,7 @@ Public Class MainWindowTests
                    Sent(oMain)
                    oMain.rangeOCP.Value = 4
                    Sent(oMain)
-                   oMain.rangeResister.Value = 0.5
+                   oMain.rangeResistance.Value = 0.5
                    Sent(oMain)
                    oMain.swOutput.Value = True
                    Sent(oMain)
@@ -130,12 +130,12 @@ Public Class MainWindowTests
                    AssertPsu(oSim, "RES?", "+0.500")
                    AssertPsu(oSim, "OUTP?", "1")
                    ' 5 V through 0.5 ohm into the 10 ohm load: constant voltage.
-                   Assert.True(WaitFor(Function() oMain.txtDispCurr.Text = "+0.476" And oMain.Led2.Value), oMain.txtDispCurr.Text)
+                   Assert.True(WaitFor(Function() oMain.txtDispCurr.Text = "+0.476" And oMain.ledCV.Value), oMain.txtDispCurr.Text)
                    Assert.Equal("+4.76", oMain.txtDispVolt.Text)
-                   Assert.False(oMain.Led4.Value)
+                   Assert.False(oMain.ledCC.Value)
                    ' Above the current setpoint: constant current.
                    oSim.Handle("CURR 0.3")
-                   Assert.True(WaitFor(Function() oMain.Led4.Value And Not oMain.Led2.Value))
+                   Assert.True(WaitFor(Function() oMain.ledCC.Value And Not oMain.ledCV.Value))
                    Assert.True(WaitFor(Function() oMain.rangeCurrent.Value = 0.3))
                    oMain.Close()
                End Sub)
