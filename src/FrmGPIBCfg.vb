@@ -13,26 +13,26 @@ Public Class FrmGPIBCfg
     ''' </summary>
     Private Sub FrmGPIBCfg_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If sResourceString <> "" Then
-            Dim aary() As String, sTemp As String
-            Dim aaary() As String, iFind As Integer
-            aary = Split(sResourceString, "::")
-            If aary.Count > 0 Then
-                iFind = InStr(aary(0), "ASRL")
+            Dim aResource() As String, sTemp As String
+            Dim aIPAddr() As String, iFind As Integer
+            aResource = Split(sResourceString, "::")
+            If aResource.Count > 0 Then
+                iFind = InStr(aResource(0), "ASRL")
                 If iFind > 0 Then
                     ' Takes the text after the four characters of "ASRL", so "ASRL12" gives "12".
-                    sTemp = Mid(aary(0), 5)
+                    sTemp = Mid(aResource(0), 5)
                     numUsbCommNo.Value = Val(sTemp)
                     If sComSetting = "" Then rdoUSB.Checked = True Else rdoRs232.Checked = True
                 Else
-                    If InStr(aary(0), "TCPIP") > 0 Then
-                        aaary = Split(aary(1), ".")
-                        numIP1.Value = aaary(0)
-                        numIP2.Value = aaary(1)
-                        numIP3.Value = aaary(2)
-                        numIP4.Value = aaary(3)
+                    If InStr(aResource(0), "TCPIP") > 0 Then
+                        aIPAddr = Split(aResource(1), ".")
+                        numIP1.Value = aIPAddr(0)
+                        numIP2.Value = aIPAddr(1)
+                        numIP3.Value = aIPAddr(2)
+                        numIP4.Value = aIPAddr(3)
                         rdoIP.Checked = True
                     Else
-                        rangeGPIBAddr.Value = Val(aary(1))
+                        rangeGPIBAddr.Value = Val(aResource(1))
                         rdoGPIB.Checked = True
                     End If
                 End If

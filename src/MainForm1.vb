@@ -52,7 +52,7 @@ Public Class MainForm1
         oConn.oParent = Me
         oConn.Show()
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnCfg.Click
+    Private Sub btnConnCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnCfg.Click
         menuConnect()
     End Sub
     ''' <summary>
@@ -60,7 +60,7 @@ Public Class MainForm1
     ''' stops the timer first). DoQryInit runs only on a change into the connected state. The timer
     ''' runs exactly when the device is connected.
     ''' </summary>
-    Private Sub Main1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub MainForm1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Dim bReconnect As Boolean = False
         If bConnected <> oConn.bDevConnected Then
             bReconnect = True
@@ -88,13 +88,13 @@ Public Class MainForm1
         System.Windows.Forms.Application.Exit()
     End Sub
 
-    Private Sub Main1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub MainForm1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If bConnected Then
             oConn.DevClose()
         End If
     End Sub
 
-    Private Sub Main1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MainForm1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         InitPsuCmd()
         bConnected = False
         SetupControlState(bConnected)
@@ -577,7 +577,7 @@ Public Class MainForm1
         txtSendBuffer.Text = cmdSetRes + rangeResistance.Value.ToString
     End Sub
 
-    Public Sub menuAbount()
+    Public Sub menuAbout()
         Dim oAbout As New AboutBoxPSU
         Dim bTimerEnb As Boolean = False
         If TimerQuery.Enabled Then
@@ -589,7 +589,7 @@ Public Class MainForm1
         TimerQuery.Enabled = bTimerEnb
     End Sub
     Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
-        menuAbount()
+        menuAbout()
     End Sub
 
     Private Sub btnScriptEditor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScriptEditor.Click

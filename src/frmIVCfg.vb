@@ -114,7 +114,7 @@ Public Class frmIVCfg
 
             oConn.sendCmd(cmdSetOutpMode & " CVHS")
 
-            ' Codes 0 to 3 follow the same order as DoQryInit, DoKeepSetting and ReloadOuputMode.
+            ' Codes 0 to 3 follow the same order as DoQryInit, DoKeepSetting and ReloadOutputMode.
             sOutpMode = "0"
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class frmIVCfg
     ''' <summary>
     ''' Any code other than "0", "1" or "2" selects CCLS.
     ''' </summary>
-    Private Sub ReloadOuputMode()
+    Private Sub ReloadOutputMode()
 
         If sOutpMode = "0" Then
             optCVHS.Checked = True
