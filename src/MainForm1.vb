@@ -7,7 +7,6 @@ Public Class MainForm1
     Public sErrMsg As String = ""
     Public FirmwareVer As String = ""
     Public ApplicationVer As String = "1.2.5.8"
-    Dim sVar As String
     ''' <summary>
     ''' Selects the polling slot in DoQryTimer.
     ''' </summary>
@@ -208,9 +207,9 @@ Public Class MainForm1
         rangeResistance.CoercionInterval = 1 / Math.Pow(10, iResDigi + 1)
         rangeResistance.Value = oConn.getCmd("RES?")
 
-        swOutput.Value = IIf(oConn.getCmd(cmdQryOutp) = "1", True, False)
-        swBleeder.Value = IIf(oConn.getCmd(cmdQryConfBleederStat) = "1", True, False)
-        swBuzzer.Value = IIf(oConn.getCmd(cmdQryConfBeepStat) = "1", True, False)
+        swOutput.Value = (oConn.getCmd(cmdQryOutp) = "1")
+        swBleeder.Value = (oConn.getCmd(cmdQryConfBleederStat) = "1")
+        swBuzzer.Value = (oConn.getCmd(cmdQryConfBeepStat) = "1")
 
         ' These replies are converted implicitly to Integer, so a non-numeric reply throws here.
         Dim iCtrlVolt As Integer = oConn.getCmd(cmdQryConfVoltCtrl)
@@ -354,7 +353,7 @@ Public Class MainForm1
                         End Select
                         iCount = iCount + 1
                     Case 4
-                        swOutput.Value = IIf(oConn.getCmd(cmdQryOutp) = "1", True, False)
+                        swOutput.Value = (oConn.getCmd(cmdQryOutp) = "1")
                         bOutputMode = swOutput.Value
                         iCount = iCount + 1
                     Case 5
@@ -633,8 +632,6 @@ Public Class MainForm1
     ''' are disabled while it is open.
     ''' </summary>
     Private Sub btnDataLog_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDataLog.Click
-        Dim bTimerEnb As Boolean = False
-
         DataLogDisable(False)
         If oDataLog Is Nothing Then
             oDataLog = New frmDataLog(Me, oConn)

@@ -51,8 +51,8 @@ Public Class frmIVCfg
             End Select
 
             'volage up slewrate
-            Dim rangeV As New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryVoltSlewRisMin)), Double), _
-                                                           CType(Val(oConn.getCmd(cmdQryVoltSlewRisMax)), Double))
+            Dim rangeV As New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryVoltSlewRisMin)), _
+                                                           Val(oConn.getCmd(cmdQryVoltSlewRisMax)))
             ' The range is set before the value because CoerceToRange would clamp a value that
             ' lies outside the old range. Val reads only a leading number, so "1.5V" gives 1.5 and
             ' "ERR" gives 0.
@@ -64,8 +64,8 @@ Public Class frmIVCfg
             If IsNumeric(sVolSlewUp) Then rangeVolSlewUp.Value = CType(sVolSlewUp, Double)
 
             'voltage slewrate down
-            rangeV = New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryVoltSlewFallMin)), Double), _
-                                                      CType(Val(oConn.getCmd(cmdQryVoltSlewFallMax)), Double))
+            rangeV = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryVoltSlewFallMin)), _
+                                                      Val(oConn.getCmd(cmdQryVoltSlewFallMax)))
 
             rangeVolSlewDown.Range = rangeV
 
@@ -73,8 +73,8 @@ Public Class frmIVCfg
             If IsNumeric(sVolSlewDown) Then rangeVolSlewDown.Value = CType(sVolSlewDown, Double)
 
             'current slewrate up
-            rangeV = New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryCurrSlewRisMin)), Double), _
-                                                      CType(Val(oConn.getCmd(cmdQryCurrSlewRisMax)), Double))
+            rangeV = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewRisMin)), _
+                                                      Val(oConn.getCmd(cmdQryCurrSlewRisMax)))
 
             rangeCurrSlewUp.Range = rangeV
 
@@ -83,8 +83,8 @@ Public Class frmIVCfg
 
 
             'current slewrate down
-            rangeV = New NationalInstruments.UI.Range(CType(Val(oConn.getCmd(cmdQryCurrSlewFallMin)), Double), _
-                                                      CType(Val(oConn.getCmd(cmdQryCurrSlewFallMax)), Double))
+            rangeV = New NationalInstruments.UI.Range(Val(oConn.getCmd(cmdQryCurrSlewFallMin)), _
+                                                      Val(oConn.getCmd(cmdQryCurrSlewFallMax)))
 
             rangeCurrSlewDown.Range = rangeV
 

@@ -236,7 +236,7 @@ Public Class frmLANCfg
             Else
                 ' In output mode nothing goes out. The button is reset from the kept value so the
                 ' display keeps matching the instrument.
-                rdoLanEnable.Checked = IIf(iLanEnable = 1, True, False)
+                rdoLanEnable.Checked = (iLanEnable = 1)
             End If
         End If
     End Sub
@@ -253,7 +253,7 @@ Public Class frmLANCfg
                 oConn.sendCmd(cmdSetCommEnableLan & " 0,LAN")
                 iLanEnable = 0
             Else
-                rdoLanDisable.Checked = IIf(iLanEnable = 0, True, False)
+                rdoLanDisable.Checked = (iLanEnable = 0)
             End If
         End If
     End Sub
@@ -265,14 +265,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoDHCPEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoDHCPEnable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoDHCPEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommLanDhcp & " 1"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommLanDhcp & " 1")
                 iLanDHCP = 1
             Else
-                rdoDHCPEnable.Checked = IIf(iLanDHCP = 1, True, False)
+                rdoDHCPEnable.Checked = (iLanDHCP = 1)
             End If
         End If
     End Sub
@@ -284,14 +282,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoDHCPDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoDHCPDisable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoDHCPDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommLanDhcp & " 0"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommLanDhcp & " 0")
                 iLanDHCP = 0
             Else
-                rdoDHCPDisable.Checked = IIf(iLanDHCP = 0, True, False)
+                rdoDHCPDisable.Checked = (iLanDHCP = 0)
             End If
         End If
     End Sub
@@ -353,14 +349,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoSocketEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoSocketEnable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoSocketEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommEnableSock & " 1"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommEnableSock & " 1")
                 iSocket = 1
             Else
-                rdoSocketEnable.Checked = IIf(iSocket = 1, True, False)
+                rdoSocketEnable.Checked = (iSocket = 1)
             End If
         End If
     End Sub
@@ -372,14 +366,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoSocketDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoSocketDisable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoSocketDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommEnableSock & " 0"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommEnableSock & " 0")
                 iSocket = 0
             Else
-                rdoSocketDisable.Checked = IIf(iSocket = 0, True, False)
+                rdoSocketDisable.Checked = (iSocket = 0)
             End If
         End If
     End Sub
@@ -391,14 +383,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoWebEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWebEnable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoWebEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommEnableWeb & " 1"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommEnableWeb & " 1")
                 iWeb = 1
             Else
-                rdoWebEnable.Checked = IIf(iWeb = 1, True, False)
+                rdoWebEnable.Checked = (iWeb = 1)
             End If
         End If
     End Sub
@@ -410,14 +400,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoWebDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoWebDisable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoWebDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommEnableWeb & " 0"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommEnableWeb & " 0")
                 iWeb = 0
             Else
-                rdoWebDisable.Checked = IIf(iWeb = 0, True, False)
+                rdoWebDisable.Checked = (iWeb = 0)
             End If
         End If
     End Sub
@@ -429,14 +417,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoPasswordEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoPasswordEnable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoPasswordEnable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommLanWebPact & " 1"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommLanWebPact & " 1")
                 iPassword = 1
             Else
-                rdoPasswordEnable.Checked = IIf(iPassword = 1, True, False)
+                rdoPasswordEnable.Checked = (iPassword = 1)
             End If
         End If
     End Sub
@@ -448,14 +434,12 @@ Public Class frmLANCfg
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub rdoPasswordDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoPasswordDisable.CheckedChanged
-        Dim sCmd As String
         If Me.Visible = True And (rdoPasswordDisable.Checked Or oParent.bOutputMode) Then
             If Not oParent.bOutputMode Then
-                sCmd = cmdSetCommLanWebPact & " 0"
-                oConn.sendCmd(sCmd)
+                oConn.sendCmd(cmdSetCommLanWebPact & " 0")
                 iPassword = 0
             Else
-                rdoPasswordDisable.Checked = IIf(iPassword = 0, True, False)
+                rdoPasswordDisable.Checked = (iPassword = 0)
             End If
         End If
     End Sub
