@@ -283,7 +283,7 @@ Public Class MainForm1
                             If (iCount > 10000) Then
                                 iCount = 0
                             End If
-                        ElseIf IsNumeric(sErrMsg) Then
+                        Else
                             ' The register value is taken apart one bit at a time: each step
                             ' removes the tested bit and divides by 2, 4, 2, 16, 2, 4, 2. With
                             ' only tested bits set, bits 0, 1, 3, 4, 8, 9, 11 and 12 open the
