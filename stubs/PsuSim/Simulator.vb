@@ -119,7 +119,8 @@ Public Class Simulator
                 oSet.Value = Math.Round(Math.Max(oSet.Min, Math.Min(oSet.Max, dValue)), oSet.Decimals)
             End If
         ElseIf sKey = "OUTP:MODE" Then
-            If Array.IndexOf(aOutpModes, sArg.ToUpperInvariant()) >= 0 Then oInt(sKey) = Array.IndexOf(aOutpModes, sArg.ToUpperInvariant())
+            iValue = Array.IndexOf(aOutpModes, sArg.ToUpperInvariant())
+            If iValue >= 0 Then oInt(sKey) = iValue
         ElseIf sKey = "SYST:COMM:ENAB" Then
             ' "1,LAN": the state, then the interface.
             oInt(sKey) = If(sArg.StartsWith("1"), 1, 0)
